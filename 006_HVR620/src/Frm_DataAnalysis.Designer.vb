@@ -1,0 +1,228 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_DataAnalysis
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Me.components = New System.ComponentModel.Container
+    Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+    Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+    Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+    Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_DataAnalysis))
+    Me.DataGridView1 = New System.Windows.Forms.DataGridView
+    Me.Button2 = New System.Windows.Forms.Button
+    Me.Button1 = New System.Windows.Forms.Button
+    Me.Button3 = New System.Windows.Forms.Button
+    Me.Panel1 = New System.Windows.Forms.Panel
+    Me.GroupBox18 = New System.Windows.Forms.GroupBox
+    Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+    Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn
+    Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn
+    Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn
+    Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn
+    Me.Column6 = New System.Windows.Forms.DataGridViewButtonColumn
+    CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+    Me.Panel1.SuspendLayout()
+    Me.GroupBox18.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'DataGridView1
+    '
+    Me.DataGridView1.BackgroundColor = System.Drawing.SystemColors.Control
+    Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+    DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+    DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Control
+    DataGridViewCellStyle6.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold)
+    DataGridViewCellStyle6.ForeColor = System.Drawing.SystemColors.WindowText
+    DataGridViewCellStyle6.SelectionBackColor = System.Drawing.Color.DarkGoldenrod
+    DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+    DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+    Me.DataGridView1.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle6
+    Me.DataGridView1.ColumnHeadersHeight = 28
+    Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+    Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column5, Me.Column3, Me.Column6})
+    DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+    DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
+    DataGridViewCellStyle1.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold)
+    DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Blue
+    DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.DarkGoldenrod
+    DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+    DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+    Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle1
+    Me.DataGridView1.GridColor = System.Drawing.SystemColors.ActiveCaption
+    Me.DataGridView1.Location = New System.Drawing.Point(7, 28)
+    Me.DataGridView1.Name = "DataGridView1"
+    Me.DataGridView1.ReadOnly = True
+    Me.DataGridView1.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+    Me.DataGridView1.RowTemplate.Height = 28
+    Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+    Me.DataGridView1.Size = New System.Drawing.Size(812, 309)
+    Me.DataGridView1.TabIndex = 705
+    '
+    'Button2
+    '
+    Me.Button2.Anchor = System.Windows.Forms.AnchorStyles.Top
+    Me.Button2.BackColor = System.Drawing.SystemColors.Control
+    Me.Button2.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Button2.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold)
+    Me.Button2.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.Button2.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Button2.Location = New System.Drawing.Point(503, 343)
+    Me.Button2.Name = "Button2"
+    Me.Button2.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Button2.Size = New System.Drawing.Size(121, 26)
+    Me.Button2.TabIndex = 702
+    Me.Button2.Text = "导出记录(CSV)"
+    Me.Button2.UseVisualStyleBackColor = False
+    '
+    'Button1
+    '
+    Me.Button1.Anchor = System.Windows.Forms.AnchorStyles.Top
+    Me.Button1.BackColor = System.Drawing.SystemColors.Control
+    Me.Button1.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Button1.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold)
+    Me.Button1.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.Button1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Button1.Location = New System.Drawing.Point(235, 343)
+    Me.Button1.Name = "Button1"
+    Me.Button1.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Button1.Size = New System.Drawing.Size(121, 26)
+    Me.Button1.TabIndex = 704
+    Me.Button1.Text = "读记录"
+    Me.Button1.UseVisualStyleBackColor = False
+    '
+    'Button3
+    '
+    Me.Button3.Anchor = System.Windows.Forms.AnchorStyles.Top
+    Me.Button3.BackColor = System.Drawing.SystemColors.Control
+    Me.Button3.Cursor = System.Windows.Forms.Cursors.Default
+    Me.Button3.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold)
+    Me.Button3.ForeColor = System.Drawing.SystemColors.ControlText
+    Me.Button3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+    Me.Button3.Location = New System.Drawing.Point(369, 343)
+    Me.Button3.Name = "Button3"
+    Me.Button3.RightToLeft = System.Windows.Forms.RightToLeft.No
+    Me.Button3.Size = New System.Drawing.Size(121, 26)
+    Me.Button3.TabIndex = 704
+    Me.Button3.Text = "清除记录"
+    Me.Button3.UseVisualStyleBackColor = False
+    '
+    'Panel1
+    '
+    Me.Panel1.Anchor = System.Windows.Forms.AnchorStyles.Top
+    Me.Panel1.Controls.Add(Me.GroupBox18)
+    Me.Panel1.Location = New System.Drawing.Point(6, 3)
+    Me.Panel1.Name = "Panel1"
+    Me.Panel1.Size = New System.Drawing.Size(840, 398)
+    Me.Panel1.TabIndex = 2
+    '
+    'GroupBox18
+    '
+    Me.GroupBox18.Controls.Add(Me.DataGridView1)
+    Me.GroupBox18.Controls.Add(Me.Button2)
+    Me.GroupBox18.Controls.Add(Me.Button1)
+    Me.GroupBox18.Controls.Add(Me.Button3)
+    Me.GroupBox18.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold)
+    Me.GroupBox18.ForeColor = System.Drawing.Color.Blue
+    Me.GroupBox18.Location = New System.Drawing.Point(7, 5)
+    Me.GroupBox18.Name = "GroupBox18"
+    Me.GroupBox18.Size = New System.Drawing.Size(825, 377)
+    Me.GroupBox18.TabIndex = 58
+    Me.GroupBox18.TabStop = False
+    Me.GroupBox18.Text = "数据分析"
+    '
+    'Timer1
+    '
+    Me.Timer1.Interval = 1000
+    '
+    'Column1
+    '
+    Me.Column1.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.ColumnHeader
+    DataGridViewCellStyle2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+    Me.Column1.DefaultCellStyle = DataGridViewCellStyle2
+    Me.Column1.HeaderText = "序号"
+    Me.Column1.Name = "Column1"
+    Me.Column1.ReadOnly = True
+    Me.Column1.Width = 67
+    '
+    'Column2
+    '
+    Me.Column2.HeaderText = "事件类型"
+    Me.Column2.Name = "Column2"
+    Me.Column2.ReadOnly = True
+    Me.Column2.Width = 160
+    '
+    'Column5
+    '
+    Me.Column5.HeaderText = "事件项目"
+    Me.Column5.Name = "Column5"
+    Me.Column5.ReadOnly = True
+    Me.Column5.Width = 250
+    '
+    'Column3
+    '
+    Me.Column3.HeaderText = "运行时长"
+    Me.Column3.Name = "Column3"
+    Me.Column3.ReadOnly = True
+    Me.Column3.Width = 200
+    '
+    'Column6
+    '
+    DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+    DataGridViewCellStyle5.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+    DataGridViewCellStyle5.NullValue = "读取"
+    Me.Column6.DefaultCellStyle = DataGridViewCellStyle5
+    Me.Column6.HeaderText = "详细数据"
+    Me.Column6.Name = "Column6"
+    Me.Column6.ReadOnly = True
+    Me.Column6.Text = ""
+    Me.Column6.Width = 90
+    '
+    'Frm_DataAnalysis
+    '
+    Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.ClientSize = New System.Drawing.Size(851, 620)
+    Me.Controls.Add(Me.Panel1)
+    Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+    Me.Name = "Frm_DataAnalysis"
+    Me.Text = "Frm_DataAnalysis"
+    CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+    Me.Panel1.ResumeLayout(False)
+    Me.GroupBox18.ResumeLayout(False)
+    Me.ResumeLayout(False)
+
+  End Sub
+  Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+  Public WithEvents Button2 As System.Windows.Forms.Button
+  Public WithEvents Button1 As System.Windows.Forms.Button
+  Public WithEvents Button3 As System.Windows.Forms.Button
+  Friend WithEvents Panel1 As System.Windows.Forms.Panel
+  Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+  Friend WithEvents Timer1 As System.Windows.Forms.Timer
+  Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+  Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+  Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+  Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+  Friend WithEvents Column6 As System.Windows.Forms.DataGridViewButtonColumn
+End Class
