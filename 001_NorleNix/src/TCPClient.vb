@@ -3,6 +3,9 @@ Imports System.Net
 Imports System.Threading
 Imports System.Text
 
+' Its own namespace keeps the class apart from the shared field Common.TCPClient.
+Namespace Cloud
+
 ''' <summary>
 ''' Wraps one IPv4 TCP socket. Connect completes asynchronously, and results reach callers through
 ''' OnRetrunInfo, which may fire on a thread-pool thread.
@@ -262,3 +265,5 @@ Public Class TCPClient
     End Sub
 
 End Class
+
+End Namespace

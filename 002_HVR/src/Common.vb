@@ -239,7 +239,7 @@ Label_L0:
                 ElseIf FunNum = 6 Then
                     ByteNum = &H8
                     cp = ByteNum - &H6
-                    Chartimes = 3
+                    Chartimes = 4
                 End If
             Else
                 ' A caller-supplied ByteNum is the full reply length. Function 12 replies have no
@@ -382,8 +382,8 @@ Label_L0:
             End Select
 
             ' For function 4, a function byte of 132 (4 with the Modbus exception bit 80h) or 0
-            ' returns True. ErrorFunNumFlag is set and InData is left unchanged.
-            If FunNum = 4 Then
+            ' returns True (TCP replies hold only the data, no function byte). ErrorFunNumFlag is set and InData is left unchanged.
+            If FunNum = 4 And ComStyle <> NorleNix.Common._ComType.TCP Then
                 ErrorFunNumFlag = False
                 If Send(1) = 132 Then
                     ErrorFunNumFlag = True
@@ -497,11 +497,11 @@ L1:
     Public Function Info(ByVal inftxt As ParaSet.info_Text) As String
         ' Uses the same language selection as OutItemStr.
         If InitValue(1) = 0 Then
-            Return ParaSet.info_Text_C.Item(inftxt)
+            Return ParaSet.info_Text_C(inftxt)
         ElseIf InitValue(1) = 2 Then
-            Return ParaSet.info_Text_TW.Item(inftxt)
+            Return ParaSet.info_Text_TW(inftxt)
         Else
-            Return ParaSet.info_Text_E.Item(inftxt)
+            Return ParaSet.info_Text_E(inftxt)
         End If
     End Function
     ''' <summary>

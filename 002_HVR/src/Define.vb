@@ -268,3 +268,13 @@ Module Define
     Public ErrorFunNumFlag As Boolean = False      '是否是使用另外一种功能指令发送
 
 End Module
+
+''' <summary>
+''' A controller as the configuration and monitoring parts see it: the names of its output items
+''' in each language ("NN  name", the text from the fifth character on).
+''' </summary>
+Public Class Controller
+    Public Output_C() As String
+    Public Output_TW() As String
+    Public Output_E() As String
+End Class

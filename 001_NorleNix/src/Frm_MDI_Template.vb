@@ -1,0 +1,26 @@
+''' <summary>
+''' The MDI area in which a controller's pages open (fr.MdiParent = ...). A model replaces the
+''' overridable InitializeComponent; pnlTerminals is a panel it may remove.
+''' </summary>
+Public Class Frm_MDI_Template
+    Inherits System.Windows.Forms.Form
+
+    Protected pnlTerminals As Panel
+
+    Public Sub New()
+        Me.InitializeComponent()
+        Me.IsMdiContainer = True
+    End Sub
+
+    Public Overridable Sub InitializeComponent()
+        Me.pnlTerminals = New Panel()
+        Me.SuspendLayout()
+        Me.pnlTerminals.Dock = DockStyle.Right
+        Me.pnlTerminals.Name = "pnlTerminals"
+        Me.pnlTerminals.Width = 120
+        Me.ClientSize = New Size(800, 600)
+        Me.Controls.Add(Me.pnlTerminals)
+        Me.Name = "Frm_MDI_Template"
+        Me.ResumeLayout(False)
+    End Sub
+End Class

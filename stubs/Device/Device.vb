@@ -1,0 +1,184 @@
+' STAND-IN for the controller device (an HVR regulator or an HGM6100N genset controller), which
+' cannot be had here. It holds a simulated controller's registers and coils and answers
+'  - Modbus TCP (MBAP header) on 127.0.0.1, port 502, and
+'  - Modbus RTU frames with CRC in UDP datagrams on 127.0.0.1, port RtuPort: the path that the
+'    USB HID stand-in and the cloud relay stand-in carry.
+' Every answer is computed from the request and the registers it holds. Register 122 holds the
+' model code given as the first argument (1000, 620, 410, 610, ...).
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+
+Public Class Device
+    Public Const RtuPort As Integer = 5020
+    Public Registers(65535) As UShort
+    Public Coils(65535) As Boolean
+    Private tcp As TcpListener
+    Private udp As UdpClient
+    Private ReadOnly gate As New Object
+
+    Public Sub New(ByVal model As UShort)
+        Me.Registers(122) = model
+    End Sub
+
+    ''' <summary>Starts both listeners on background threads.</summary>
+    Public Sub Start(Optional ByVal tcpPort As Integer = 502, Optional ByVal rtuPort As Integer = RtuPort)
+        Me.tcp = New TcpListener(IPAddress.Loopback, tcpPort)
+        Me.tcp.Start()
+        Me.udp = New UdpClient(New IPEndPoint(IPAddress.Loopback, rtuPort))
+        Dim t1 As New Thread(AddressOf Me.AcceptLoop) With {.IsBackground = True}
+        Dim t2 As New Thread(AddressOf Me.RtuLoop) With {.IsBackground = True}
+        t1.Start()
+        t2.Start()
+    End Sub
+
+    Public Sub [Stop]()
+        Try
+            Me.tcp.Stop()
+            Me.udp.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Answers one PDU (function code first, no address, no CRC). Functions 1, 3, 4, 5 and 6;
+    ''' anything else gets exception 1, an address past the end exception 2.
+    ''' </summary>
+    Public Function Answer(ByVal pdu() As Byte) As Byte()
+        Dim fn As Byte = pdu(0)
+        If pdu.Length < 5 Then Return {CByte(fn Or &H80), 3}
+        Dim start As Integer = (CInt(pdu(1)) << 8) + pdu(2)
+        Dim n As Integer = (CInt(pdu(3)) << 8) + pdu(4)
+        SyncLock Me.gate
+            Select Case fn
+                Case 3, 4
+                    If n < 1 OrElse n > 125 Then Return {CByte(fn Or &H80), 3}
+                    If start + n > 65536 Then Return {CByte(fn Or &H80), 2}
+                    Dim r(1 + n * 2) As Byte
+                    r(0) = fn
+                    r(1) = CByte(n * 2)
+                    For i As Integer = 0 To n - 1
+                        r(2 + i * 2) = CByte(Me.Registers(start + i) >> 8)
+                        r(3 + i * 2) = CByte(Me.Registers(start + i) And &HFF)
+                    Next
+                    Return r
+                Case 1
+                    If n < 1 OrElse n > 2000 Then Return {CByte(fn Or &H80), 3}
+                    If start + n > 65536 Then Return {CByte(fn Or &H80), 2}
+                    Dim r(1 + (n + 7) \ 8) As Byte
+                    r(0) = fn
+                    r(1) = CByte((n + 7) \ 8)
+                    For i As Integer = 0 To n - 1
+                        If Me.Coils(start + i) Then r(2 + i \ 8) = r(2 + i \ 8) Or CByte(1 << (i Mod 8))
+                    Next
+                    Return r
+                Case 5
+                    If n <> &HFF00 AndAlso n <> 0 Then Return {CByte(fn Or &H80), 3}
+                    Me.Coils(start) = (n = &HFF00)
+                    Return pdu.Take(5).ToArray()
+                Case 6
+                    Me.Registers(start) = CUShort(n)
+                    Return pdu.Take(5).ToArray()
+                Case Else
+                    Return {CByte(fn Or &H80), 1}
+            End Select
+        End SyncLock
+    End Function
+
+    ''' <summary>Answers one RTU frame (address, PDU, CRC low byte first); Nothing when the CRC is wrong.</summary>
+    Public Function AnswerRtu(ByVal frame() As Byte) As Byte()
+        If frame.Length < 4 Then Return Nothing
+        Dim crc As UShort = Crc16(frame, frame.Length - 2)
+        If frame(frame.Length - 2) <> (crc And &HFF) OrElse frame(frame.Length - 1) <> (crc >> 8) Then Return Nothing
+        Dim pdu As Byte() = Me.Answer(frame.Skip(1).Take(frame.Length - 3).ToArray())
+        Dim r(pdu.Length + 2) As Byte
+        r(0) = frame(0)
+        Array.Copy(pdu, 0, r, 1, pdu.Length)
+        crc = Crc16(r, r.Length - 2)
+        r(r.Length - 2) = CByte(crc And &HFF)
+        r(r.Length - 1) = CByte(crc >> 8)
+        Return r
+    End Function
+
+    ''' <summary>Modbus CRC-16: seed FFFF, polynomial A001.</summary>
+    Public Shared Function Crc16(ByVal data() As Byte, ByVal count As Integer) As UShort
+        Dim crc As Integer = &HFFFF
+        For i As Integer = 0 To count - 1
+            crc = crc Xor data(i)
+            For b As Integer = 0 To 7
+                If (crc And 1) = 1 Then crc = (crc >> 1) Xor &HA001 Else crc >>= 1
+            Next
+        Next
+        Return CUShort(crc)
+    End Function
+
+    Private Sub RtuLoop()
+        Try
+            Do
+                Dim from As New IPEndPoint(IPAddress.Any, 0)
+                Dim frame As Byte() = Me.udp.Receive(from)
+                Dim reply As Byte() = Me.AnswerRtu(frame)
+                If reply IsNot Nothing Then Me.udp.Send(reply, reply.Length, from)
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub AcceptLoop()
+        Try
+            Do
+                Dim c As TcpClient = Me.tcp.AcceptTcpClient()
+                Dim t As New Thread(Sub() Me.Serve(c)) With {.IsBackground = True}
+                t.Start()
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>One Modbus TCP connection: MBAP header (transaction, protocol, length, unit), then the PDU.</summary>
+    Private Sub Serve(ByVal c As TcpClient)
+        Try
+            Using s As NetworkStream = c.GetStream()
+                Do
+                    Dim head As Byte() = ReadAll(s, 7)
+                    If head Is Nothing Then Exit Do
+                    Dim pdu As Byte() = ReadAll(s, ((CInt(head(4)) << 8) + head(5)) - 1)
+                    If pdu Is Nothing Then Exit Do
+                    Dim ans As Byte() = Me.Answer(pdu)
+                    Dim r(6 + ans.Length) As Byte
+                    Array.Copy(head, r, 4)
+                    r(4) = CByte((ans.Length + 1) >> 8)
+                    r(5) = CByte((ans.Length + 1) And &HFF)
+                    r(6) = head(6)
+                    Array.Copy(ans, 0, r, 7, ans.Length)
+                    s.Write(r, 0, r.Length)
+                Loop
+            End Using
+        Catch ex As Exception
+        End Try
+        c.Close()
+    End Sub
+
+    Private Shared Function ReadAll(ByVal s As NetworkStream, ByVal n As Integer) As Byte()
+        If n < 1 Then Return Nothing
+        Dim b(n - 1) As Byte
+        Dim got As Integer = 0
+        While got < n
+            Dim k As Integer = s.Read(b, got, n - got)
+            If k = 0 Then Return Nothing
+            got += k
+        End While
+        Return b
+    End Function
+End Class
+
+Module DeviceMain
+    ''' <summary>Device.exe [model] : runs until stopped.</summary>
+    Sub Main(ByVal args() As String)
+        Dim model As UShort = If(args.Length > 0, CUShort(args(0)), CUShort(1000))
+        Dim d As New Device(model)
+        d.Start()
+        Console.WriteLine("Device stand-in, model " & model & ": Modbus TCP on 127.0.0.1:502, RTU over UDP on 127.0.0.1:" & Device.RtuPort)
+        Thread.Sleep(Timeout.Infinite)
+    End Sub
+End Module
