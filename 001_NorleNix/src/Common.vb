@@ -114,6 +114,13 @@ Public Class Common
     Public Shared AlarmType As _AlarmType
     Public Shared ComCmd As _ComCmd
 
+    ''' <summary>The controller whose pages are open: the one created last.</summary>
+    Public Shared Current As Common
+
+    Public Sub New()
+        Current = Me
+    End Sub
+
     Public Overridable Sub LoadTree(ByRef TV As TreeView)
     End Sub
 
@@ -131,6 +138,23 @@ Public Class Common
     ''' <summary>One pass of the work cycle, run by the host's timer.</summary>
     Public Overridable Sub Main_Cycle()
     End Sub
+
+    ''' <summary>The names of the sensor types of one sensor (Frm_TC_Template.eSensorType).</summary>
+    Public Overridable Function SensorTypeNames(ByVal kind As Integer) As String()
+        Return New String() {}
+    End Function
+
+    ''' <summary>The sensor's type and the eight points of its user curve.</summary>
+    Public Overridable Sub ReadSensorCurve(ByVal kind As Integer, ByRef type As Integer, ByVal x() As Integer, ByVal y() As Integer)
+    End Sub
+
+    Public Overridable Sub WriteSensorCurve(ByVal kind As Integer, ByVal type As Integer, ByVal x() As Integer, ByVal y() As Integer)
+    End Sub
+
+    ''' <summary>Fills the points of a type that has a curve of its own; False for a user curve.</summary>
+    Public Overridable Function DefaultSensorCurve(ByVal kind As Integer, ByVal type As Integer, ByVal x() As Integer, ByVal y() As Integer) As Boolean
+        Return False
+    End Function
 
     Public Overridable Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean
         Return False

@@ -28,91 +28,154 @@ Partial Class FrmMain
         Me.cboModule = New System.Windows.Forms.ComboBox()
         Me.btnConnect = New System.Windows.Forms.Button()
         Me.lblModel = New System.Windows.Forms.Label()
+        Me.pnlTop = New System.Windows.Forms.Panel()
+        Me.TreeView1 = New System.Windows.Forms.TreeView()
+        Me.TopLable = New System.Windows.Forms.Label()
+        Me.pnlMDI = New System.Windows.Forms.Panel()
+        Me.pnlBottom = New System.Windows.Forms.Panel()
+        Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
+        Me.BtnCancel = New System.Windows.Forms.Button()
+        Me.pnlTop.SuspendLayout()
+        Me.pnlBottom.SuspendLayout()
         Me.SuspendLayout()
         '
         'lblCom
         '
-        Me.lblCom.Location = New System.Drawing.Point(12, 15)
+        Me.lblCom.Location = New System.Drawing.Point(12, 9)
         Me.lblCom.Name = "lblCom"
-        Me.lblCom.Size = New System.Drawing.Size(90, 20)
+        Me.lblCom.Size = New System.Drawing.Size(70, 20)
         '
         'cboCom
         '
         Me.cboCom.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboCom.Location = New System.Drawing.Point(108, 12)
+        Me.cboCom.Location = New System.Drawing.Point(84, 6)
         Me.cboCom.Name = "cboCom"
-        Me.cboCom.Size = New System.Drawing.Size(140, 21)
+        Me.cboCom.Size = New System.Drawing.Size(120, 21)
         '
         'lblIp
         '
-        Me.lblIp.Location = New System.Drawing.Point(12, 45)
+        Me.lblIp.Location = New System.Drawing.Point(216, 9)
         Me.lblIp.Name = "lblIp"
-        Me.lblIp.Size = New System.Drawing.Size(90, 20)
+        Me.lblIp.Size = New System.Drawing.Size(70, 20)
         '
         'IpAddr1
         '
-        Me.IpAddr1.Location = New System.Drawing.Point(108, 42)
+        Me.IpAddr1.Location = New System.Drawing.Point(288, 6)
         Me.IpAddr1.Name = "IpAddr1"
-        Me.IpAddr1.Size = New System.Drawing.Size(140, 20)
+        Me.IpAddr1.Size = New System.Drawing.Size(120, 20)
         '
         'lblLanguage
         '
-        Me.lblLanguage.Location = New System.Drawing.Point(12, 75)
+        Me.lblLanguage.Location = New System.Drawing.Point(12, 39)
         Me.lblLanguage.Name = "lblLanguage"
-        Me.lblLanguage.Size = New System.Drawing.Size(90, 20)
+        Me.lblLanguage.Size = New System.Drawing.Size(70, 20)
         '
         'cboLanguage
         '
         Me.cboLanguage.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboLanguage.Items.AddRange(New Object() {"简体中文", "English", "繁體中文"})
-        Me.cboLanguage.Location = New System.Drawing.Point(108, 72)
+        Me.cboLanguage.Location = New System.Drawing.Point(84, 36)
         Me.cboLanguage.Name = "cboLanguage"
-        Me.cboLanguage.Size = New System.Drawing.Size(140, 21)
+        Me.cboLanguage.Size = New System.Drawing.Size(120, 21)
         '
         'lblModule
         '
-        Me.lblModule.Location = New System.Drawing.Point(12, 105)
+        Me.lblModule.Location = New System.Drawing.Point(216, 39)
         Me.lblModule.Name = "lblModule"
-        Me.lblModule.Size = New System.Drawing.Size(90, 20)
+        Me.lblModule.Size = New System.Drawing.Size(70, 20)
         '
         'cboModule
         '
         Me.cboModule.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboModule.Items.AddRange(New Object() {"HVR1000", "HVR410", "HVR610", "HVR620"})
-        Me.cboModule.Location = New System.Drawing.Point(108, 102)
+        Me.cboModule.Items.AddRange(New Object() {"HVR1000", "HVR410", "HVR610", "HVR620", "HGM6110N/NC/CAN", "HGM6120N/NC/CAN"})
+        Me.cboModule.Location = New System.Drawing.Point(288, 36)
         Me.cboModule.Name = "cboModule"
-        Me.cboModule.Size = New System.Drawing.Size(140, 21)
+        Me.cboModule.Size = New System.Drawing.Size(120, 21)
         '
         'btnConnect
         '
-        Me.btnConnect.Location = New System.Drawing.Point(108, 135)
+        Me.btnConnect.Location = New System.Drawing.Point(420, 5)
         Me.btnConnect.Name = "btnConnect"
-        Me.btnConnect.Size = New System.Drawing.Size(140, 26)
+        Me.btnConnect.Size = New System.Drawing.Size(100, 24)
         '
         'lblModel
         '
-        Me.lblModel.Location = New System.Drawing.Point(12, 172)
+        Me.lblModel.Location = New System.Drawing.Point(420, 39)
         Me.lblModel.Name = "lblModel"
-        Me.lblModel.Size = New System.Drawing.Size(236, 20)
+        Me.lblModel.Size = New System.Drawing.Size(260, 20)
+        '
+        'pnlTop
+        '
+        Me.pnlTop.Controls.Add(Me.lblCom)
+        Me.pnlTop.Controls.Add(Me.cboCom)
+        Me.pnlTop.Controls.Add(Me.lblIp)
+        Me.pnlTop.Controls.Add(Me.IpAddr1)
+        Me.pnlTop.Controls.Add(Me.lblLanguage)
+        Me.pnlTop.Controls.Add(Me.cboLanguage)
+        Me.pnlTop.Controls.Add(Me.lblModule)
+        Me.pnlTop.Controls.Add(Me.cboModule)
+        Me.pnlTop.Controls.Add(Me.btnConnect)
+        Me.pnlTop.Controls.Add(Me.lblModel)
+        Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlTop.Name = "pnlTop"
+        Me.pnlTop.Size = New System.Drawing.Size(1000, 66)
+        '
+        'TreeView1
+        '
+        Me.TreeView1.Dock = System.Windows.Forms.DockStyle.Left
+        Me.TreeView1.HideSelection = False
+        Me.TreeView1.Name = "TreeView1"
+        Me.TreeView1.Size = New System.Drawing.Size(200, 600)
+        '
+        'TopLable
+        '
+        Me.TopLable.Dock = System.Windows.Forms.DockStyle.Top
+        Me.TopLable.Font = New System.Drawing.Font("SimSun", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.TopLable.Name = "TopLable"
+        Me.TopLable.Size = New System.Drawing.Size(800, 28)
+        Me.TopLable.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'pnlMDI
+        '
+        Me.pnlMDI.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlMDI.Name = "pnlMDI"
+        '
+        'pnlBottom
+        '
+        Me.pnlBottom.Controls.Add(Me.ProgressBar1)
+        Me.pnlBottom.Controls.Add(Me.BtnCancel)
+        Me.pnlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlBottom.Name = "pnlBottom"
+        Me.pnlBottom.Size = New System.Drawing.Size(1000, 30)
+        '
+        'ProgressBar1
+        '
+        Me.ProgressBar1.Location = New System.Drawing.Point(12, 5)
+        Me.ProgressBar1.Name = "ProgressBar1"
+        Me.ProgressBar1.Size = New System.Drawing.Size(300, 20)
+        Me.ProgressBar1.Visible = False
+        '
+        'BtnCancel
+        '
+        Me.BtnCancel.Location = New System.Drawing.Point(320, 3)
+        Me.BtnCancel.Name = "BtnCancel"
+        Me.BtnCancel.Size = New System.Drawing.Size(80, 24)
+        Me.BtnCancel.Visible = False
         '
         'FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(264, 205)
-        Me.Controls.Add(Me.lblCom)
-        Me.Controls.Add(Me.cboCom)
-        Me.Controls.Add(Me.lblIp)
-        Me.Controls.Add(Me.IpAddr1)
-        Me.Controls.Add(Me.lblLanguage)
-        Me.Controls.Add(Me.cboLanguage)
-        Me.Controls.Add(Me.lblModule)
-        Me.Controls.Add(Me.cboModule)
-        Me.Controls.Add(Me.btnConnect)
-        Me.Controls.Add(Me.lblModel)
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.pnlMDI)
+        Me.Controls.Add(Me.TopLable)
+        Me.Controls.Add(Me.TreeView1)
+        Me.Controls.Add(Me.pnlBottom)
+        Me.Controls.Add(Me.pnlTop)
         Me.Name = "FrmMain"
+        Me.pnlTop.ResumeLayout(False)
+        Me.pnlBottom.ResumeLayout(False)
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
     Friend WithEvents lblCom As System.Windows.Forms.Label
@@ -125,5 +188,12 @@ Partial Class FrmMain
     Friend WithEvents cboModule As System.Windows.Forms.ComboBox
     Friend WithEvents btnConnect As System.Windows.Forms.Button
     Friend WithEvents lblModel As System.Windows.Forms.Label
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents TopLable As System.Windows.Forms.Label
+    Friend WithEvents pnlMDI As System.Windows.Forms.Panel
+    Friend WithEvents pnlBottom As System.Windows.Forms.Panel
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
 
 End Class

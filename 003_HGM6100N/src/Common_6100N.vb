@@ -679,6 +679,9 @@ Close:
         通讯失败 = 0
         密码正确 = 1
         密码错误 = 2
+        pwerror = 0
+        lost_conn = 0
+        cancel = 2
     End Enum
 
     Function ReadModulePassword() As ReadPWResult

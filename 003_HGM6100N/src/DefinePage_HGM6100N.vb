@@ -82,6 +82,14 @@ Public Class DefinePage_HGM6100N
         AddHandler PictureBox2.MouseDown, AddressOf PictureBox2_MouseDown
     End Sub
 
+    ''' <summary>
+    ''' Arms the page drag: PictureBox2_MouseMove starts it once the pointer leaves this box.
+    ''' </summary>
+    Private Sub PictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Dim dragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - (dragSize.Width \ 2), e.Y - (dragSize.Height \ 2)), dragSize)
+    End Sub
+
     Private Sub PictureBox3_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseUp
         Me.PictureBox3.Image = My.Resources.关闭红
     End Sub

@@ -24,6 +24,7 @@ Module Define_6100N
     Public IFWriteContrPassword As Boolean
     Public ContrPassword As UShort = 318       '面板设置和参数设置中的密码,在写产品信息到寄存器的时候都要加上这个密码
     Public ModPassword As UShort      '产品自身的密码  自已带54个密码 ，初始时为：318
+    Public PicData(,) As Byte         '开机画面的点阵数据，按行写入
 
     '为事件记录添加的结构体
     Structure _EventRecord

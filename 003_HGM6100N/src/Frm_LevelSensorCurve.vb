@@ -1,6 +1,6 @@
 Imports NorleNix
 
-Public Class Frm_LevelSensorCurve
+Public Class Frm_LevelSensor
 	Inherits Frm_TC_Template
 	Public Sub New()
         MyBase.New()

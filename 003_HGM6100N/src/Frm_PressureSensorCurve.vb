@@ -1,6 +1,6 @@
 Imports NorleNix
 
-Public Class Frm_PressureSensorCurve
+Public Class Frm_PressureSensor
     Inherits Frm_TC_Template
 	Public Sub New()
         MyBase.New()

@@ -1,6 +1,6 @@
 Imports NorleNix
 
-Public Class Frm_TemperatureSensorCurve
+Public Class Frm_TemperatureSensor
 	Inherits Frm_TC_Template
 	Public Sub New()
         MyBase.New()

@@ -17,5 +17,18 @@ Public Enum Enum_NodeType As Byte
     HalfRow_Str
     HalfRow_Icon
     HalfRow_Value
+    'HGM6100N user page rows and drag targets---
+    FullRow_FixedInfo
+    FullRow_UserText
+    FullRow_UserValue
+    MiniRow_FixedInfo
+    MiniRow_UserText
+    MiniRow_UserValue
+    ToDo
+    ToDo_Alarm
+    ToDo_Output
+    ToDi
+    ToDi_Monitor
+    ToDi_Alarm
 
 End Enum
