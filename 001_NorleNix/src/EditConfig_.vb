@@ -42,14 +42,15 @@ Namespace Global.UserControl
         Public Sub New()
             Me.lblName.AutoSize = False
             Me.lblName.TextAlign = ContentAlignment.MiddleLeft
-            Me.lblUnit.AutoSize = True
-            Me.lblRange.AutoSize = True
-            Me.lblView.AutoSize = True
+            Me.lblUnit.TextAlign = ContentAlignment.MiddleLeft
+            Me.lblRange.TextAlign = ContentAlignment.MiddleLeft
+            Me.lblView.TextAlign = ContentAlignment.MiddleLeft
             Me.trkValue.TickStyle = TickStyle.None
             Me.trkValue.AutoSize = False
             Me.nudValue.Maximum = 65535
             Me.nudValue.Minimum = -65535
             Me.Controls.AddRange(New Control() {Me.lblName, Me.nudValue, Me.trkValue, Me.lblUnit, Me.lblRange, Me.lblView})
+            Me.AutoScaleMode = AutoScaleMode.None
             Me.Size = New Size(420, 24)
             Me.ArrangeControls()
         End Sub
@@ -79,6 +80,7 @@ Namespace Global.UserControl
             End Get
             Set(ByVal value As String)
                 Me.lblRange.Text = value
+                Me.ArrangeControls()
             End Set
         End Property
 
@@ -88,6 +90,7 @@ Namespace Global.UserControl
             End Get
             Set(ByVal value As String)
                 Me.lblView.Text = value
+                Me.ArrangeControls()
             End Set
         End Property
 
@@ -220,35 +223,35 @@ Namespace Global.UserControl
             Me.CValue = Me.trkValue.Value
         End Sub
 
-        Private Sub EditConfig__Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
             Me.ArrangeControls()
         End Sub
 
         ''' <summary>Name on the left; the box (or the track) after it; then unit, view and range.</summary>
         Private Sub ArrangeControls()
-            Dim h As Integer = Math.Max(20, Me.Height)
-            Dim x As Integer = Math.Max(60, Me.Width * 2 \ 5)
+            Dim h As Integer = Me.ClientSize.Height
+            Dim x As Integer = Math.Min(250, Me.Width \ 2) + Me._numMove
             Dim track As Boolean = (Me._style = CVType.CTrack Or Me._style = CVType.CView)
-            Me.lblName.SetBounds(0, 0, x, h)
+            Me.lblName.SetBounds(0, 0, Math.Max(0, x - 4), h)
             Me.nudValue.Visible = (Me._style <> CVType.CView)
             Me.trkValue.Visible = track
             Me.lblView.Visible = (Me._style = CVType.CView)
-            x += Me._numMove
             If Me.nudValue.Visible Then
-                Me.nudValue.SetBounds(x, 0, 70, h)
-                x += 72
+                Me.nudValue.SetBounds(x, (h - Me.nudValue.Height) \ 2, 80, Me.nudValue.Height)
+                x += 84
             End If
             If track Then
-                Me.trkValue.SetBounds(x, 0, 100, h)
-                x += 102
+                Me.trkValue.SetBounds(x, 0, 120, h)
+                x += 124
             End If
-            Me.lblUnit.Location = New Point(x, 3)
-            x += Me.lblUnit.Width + 4
+            Me.lblUnit.SetBounds(x, 0, Me.lblUnit.PreferredWidth, h)
+            x += Me.lblUnit.PreferredWidth + 4
             If Me.lblView.Visible Then
-                Me.lblView.Location = New Point(x, 3)
-                x += 60
+                Me.lblView.SetBounds(x, 0, Me.lblView.PreferredWidth, h)
+                x += Me.lblView.PreferredWidth + 4
             End If
-            Me.lblRange.Location = New Point(x + Me._rangeMove, 3)
+            Me.lblRange.SetBounds(x + Me._rangeMove, 0, Me.lblRange.PreferredWidth, h)
         End Sub
     End Class
 End Namespace

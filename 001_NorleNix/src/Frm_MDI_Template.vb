@@ -10,6 +10,17 @@ Public Class Frm_MDI_Template
     Public Sub New()
         Me.InitializeComponent()
         Me.IsMdiContainer = True
+        For Each c As Control In Me.Controls
+            If TypeOf c Is MdiClient Then AddHandler c.ControlAdded, AddressOf Me.MdiClient_ControlAdded
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A page fills the area (maximized): sizing itself to its contents as well makes Mono's MDI
+    ''' resize it without end, so a page's AutoSize is left off here.
+    ''' </summary>
+    Private Sub MdiClient_ControlAdded(ByVal sender As Object, ByVal e As ControlEventArgs)
+        e.Control.AutoSize = False
     End Sub
 
     Public Overridable Sub InitializeComponent()
