@@ -88,13 +88,13 @@ Public Class Frm_TC_Template
 
     ''' <summary>Hands the shown type and curve back to the controller.</summary>
     Public Sub WriteValue()
-        If Common.Current Is Nothing Or Me.showing Then Exit Sub
+        If Common.Current Is Nothing Or Me.showing Or Me.cboType.SelectedIndex < 0 Then Exit Sub
         Dim x(7) As Integer, y(7) As Integer
         For i As Integer = 0 To 7
             x(i) = CInt(Val(Me.dgvCurve.Rows(i).Cells(1).Value))
             y(i) = CInt(Val(Me.dgvCurve.Rows(i).Cells(2).Value))
         Next
-        Common.Current.WriteSensorCurve(Me.SensorType, Math.Max(0, Me.cboType.SelectedIndex), x, y)
+        Common.Current.WriteSensorCurve(Me.SensorType, Me.cboType.SelectedIndex, x, y)
     End Sub
 
     ''' <summary>Sets the curve's points, as picked from the curve library.</summary>
@@ -116,6 +116,6 @@ Public Class Frm_TC_Template
     End Sub
 
     Private Sub dgvCurve_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvCurve.CellValueChanged
-        If e.RowIndex >= 0 Then Me.WriteValue()
+        If e.RowIndex >= 0 And e.ColumnIndex > 0 Then Me.WriteValue()
     End Sub
 End Class
