@@ -5,9 +5,6 @@ End Class
 Public Class Frm_UserPage_HGM6100N
     Inherits System.Windows.Forms.Form
 End Class
-Public Class Frm_Calibrate_VoltCurrent
-    Inherits System.Windows.Forms.Form
-End Class
 Public Class DefineRow_HGM6100N
     Inherits System.Windows.Forms.UserControl
     Public NodeType As Enum_NodeType

@@ -143,6 +143,9 @@ Partial Class Frm_Calibrate_VoltCurrent
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.NumericUpDown10 = New System.Windows.Forms.NumericUpDown()
+        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         CType(Me.NumericUpDown19, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericUpDown15, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox6.SuspendLayout()
@@ -179,6 +182,8 @@ Partial Class Frm_Calibrate_VoltCurrent
         CType(Me.NumericUpDown27, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox8.SuspendLayout()
         CType(Me.NumericUpDown5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Button32
@@ -284,6 +289,7 @@ Partial Class Frm_Calibrate_VoltCurrent
         Me.GroupBox6.Controls.Add(Me.NumericUpDown15)
         Me.GroupBox6.Controls.Add(Me.NumericUpDown19)
         Me.GroupBox6.Controls.Add(Me.Button50)
+        Me.GroupBox6.Controls.Add(Me.NumericUpDown10)
         Me.GroupBox6.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
         Me.GroupBox6.ForeColor = System.Drawing.Color.Blue
         Me.GroupBox6.Location = New System.Drawing.Point(13, 147)
@@ -554,6 +560,7 @@ Partial Class Frm_Calibrate_VoltCurrent
         Me.Panel1.Controls.Add(Me.Label52)
         Me.Panel1.Controls.Add(Me.Label14)
         Me.Panel1.Controls.Add(Me.Label15)
+        Me.Panel1.Controls.Add(Me.ComboBox5)
         Me.Panel1.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.Panel1.Location = New System.Drawing.Point(54, 2)
         Me.Panel1.Name = "Panel1"
@@ -2032,6 +2039,34 @@ Partial Class Frm_Calibrate_VoltCurrent
         '
         Me.Timer1.Interval = 500
         '
+        'NumericUpDown10
+        '
+        Me.NumericUpDown10.DecimalPlaces = 1
+        Me.NumericUpDown10.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.NumericUpDown10.ForeColor = System.Drawing.Color.Green
+        Me.NumericUpDown10.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
+        Me.NumericUpDown10.Location = New System.Drawing.Point(85, 101)
+        Me.NumericUpDown10.Maximum = New Decimal(New Integer() {999999, 0, 0, 0})
+        Me.NumericUpDown10.Name = "NumericUpDown10"
+        Me.NumericUpDown10.Size = New System.Drawing.Size(75, 26)
+        Me.NumericUpDown10.TabIndex = 35
+        Me.NumericUpDown10.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ComboBox5
+        '
+        Me.ComboBox5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox5.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.ComboBox5.FormattingEnabled = True
+        Me.ComboBox5.Location = New System.Drawing.Point(198, 396)
+        Me.ComboBox5.Name = "ComboBox5"
+        Me.ComboBox5.Size = New System.Drawing.Size(121, 27)
+        Me.ComboBox5.TabIndex = 84
+        Me.ComboBox5.Visible = False
+        '
+        'ErrorProvider1
+        '
+        Me.ErrorProvider1.ContainerControl = Me
+        '
         'Frm_Calibrate_VoltCurrent
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -2088,6 +2123,8 @@ Partial Class Frm_Calibrate_VoltCurrent
         Me.GroupBox8.ResumeLayout(False)
         Me.GroupBox8.PerformLayout()
         CType(Me.NumericUpDown5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDown10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
