@@ -22,7 +22,7 @@ Public Class Frm_Printer
         PrinterPara.fontName = "宋体"
         PrinterPara.fontSize = "7.5"
         PrinterPara.fontBolid = True
-        PrinterPara.fontU = New Font(PrinterPara.fontName, PrinterPara.fontSize, FontStyle.Bold)
+        PrinterPara.fontU = New Font(PrinterPara.fontName, PrinterPara.fontSize, If(PrinterPara.fontBolid, FontStyle.Bold, FontStyle.Regular))
         txtData.Font = PrinterPara.fontU
 
     End Sub
@@ -161,6 +161,7 @@ Public Class Frm_Printer
         My.Settings.字串行间距 = PrinterPara.字串行间距
         My.Settings.打印张数 = PrinterPara.打印张数
         My.Settings.二维码大小 = PrinterPara.二维码大小
+        My.Settings.纠错率 = PrinterPara.纠错率
         My.Settings.fontName = PrinterPara.fontName
         My.Settings.fontSize = PrinterPara.fontSize
         My.Settings.fontBolid = PrinterPara.fontBolid

@@ -59,7 +59,7 @@ Public Module Mod_QRcode
         PrinterPara.fontSize = My.Settings.fontSize
         PrinterPara.fontBolid = My.Settings.fontBolid
 
-        PrinterPara.fontU = New Font(PrinterPara.fontName, PrinterPara.fontSize, FontStyle.Bold)
+        PrinterPara.fontU = New Font(PrinterPara.fontName, PrinterPara.fontSize, If(PrinterPara.fontBolid, FontStyle.Bold, FontStyle.Regular))
     End Sub
     Public Structure _PrinterPara
         Public 打印机名称 As String

@@ -28,6 +28,7 @@ Partial Class FrmMain
         Me.cboModule = New System.Windows.Forms.ComboBox()
         Me.btnConnect = New System.Windows.Forms.Button()
         Me.lblModel = New System.Windows.Forms.Label()
+        Me.btnPrinter = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lblCom
@@ -95,11 +96,17 @@ Partial Class FrmMain
         Me.lblModel.Name = "lblModel"
         Me.lblModel.Size = New System.Drawing.Size(236, 20)
         '
+        'btnPrinter
+        '
+        Me.btnPrinter.Location = New System.Drawing.Point(12, 200)
+        Me.btnPrinter.Name = "btnPrinter"
+        Me.btnPrinter.Size = New System.Drawing.Size(115, 26)
+        '
         'FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(264, 205)
+        Me.ClientSize = New System.Drawing.Size(264, 240)
         Me.Controls.Add(Me.lblCom)
         Me.Controls.Add(Me.cboCom)
         Me.Controls.Add(Me.lblIp)
@@ -110,6 +117,7 @@ Partial Class FrmMain
         Me.Controls.Add(Me.cboModule)
         Me.Controls.Add(Me.btnConnect)
         Me.Controls.Add(Me.lblModel)
+        Me.Controls.Add(Me.btnPrinter)
         Me.Name = "FrmMain"
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -125,5 +133,6 @@ Partial Class FrmMain
     Friend WithEvents cboModule As System.Windows.Forms.ComboBox
     Friend WithEvents btnConnect As System.Windows.Forms.Button
     Friend WithEvents lblModel As System.Windows.Forms.Label
+    Friend WithEvents btnPrinter As System.Windows.Forms.Button
 
 End Class
