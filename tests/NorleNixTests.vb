@@ -99,4 +99,91 @@ Public Class NorleNixTests
            End Function)
     End Sub
 
+    ''' <summary>Fills the add or edit dialog: name, type and eight points; then OK.</summary>
+    Private Shared Sub FillCurve(ByVal f As Form, ByVal name As String, ByVal type As Curve_Type, ByVal xs() As Integer, ByVal ys() As Integer)
+        Find(Of TextBox)(f, "TextBox1").Text = name
+        Find(Of ComboBox)(f, "ComboBox1").SelectedIndex = type
+        For i As Integer = 0 To 7
+            Find(Of NumericUpDown)(f, "NumericUpDown" & (i + 1)).Value = xs(i)
+            Find(Of NumericUpDown)(f, "NumericUpDown" & (i + 9)).Value = ys(i)
+        Next
+        Find(Of Button)(f, "Button1").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub CurvesAreAddedEditedDeletedSavedAndReadBack()
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "curves_" & Guid.NewGuid.ToString("N") & ".xml")
+        IO.File.WriteAllText(path, "<Curve><TempCurve /><PressCurve /><LevelCurve /></Curve>")
+        Dim xs() As Integer = {0, 20, 40, 60, 80, 100, 120, 140}
+        Dim ys() As Integer = {100, 115, 130, 145, 160, 175, 190, 205}
+        Ui(Function()
+               ' The file as Open File loads it.
+               xmlDoc = New XmlDocument()
+               xmlDoc.Load(path)
+               CurveFileName = path
+               Dim msg As New List(Of String)
+               Using frm As New frm_SelectCurve
+                   frm.Show()
+                   OnNextDialog(Sub(f) FillCurve(f, "PT100", Curve_Type.TempCurve, xs, ys))
+                   frm.ToolStripButton4.PerformClick()
+                   OnNextDialog(Sub(f) FillCurve(f, "VDO", Curve_Type.PressCurve, xs, ys.Reverse().ToArray()))
+                   frm.ToolStripButton4.PerformClick()
+                   Assert.Equal(3, frm.DataGridView1.RowCount)
+                   ' Edit the second: new name, level type, last point.
+                   frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(1).Cells(0)
+                   OnNextDialog(Sub(f) FillCurve(f, "VDO 5bar", Curve_Type.LevelCurve, xs, {205, 190, 175, 160, 145, 130, 115, 90}))
+                   frm.ToolStripButton5.PerformClick()
+                   ' Delete the first, then save.
+                   frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(0).Cells(0)
+                   OkNextMessage(msg)
+                   frm.ToolStripButton6.PerformClick()
+                   Assert.True(ifTipSave)
+                   OkNextMessage(msg)
+                   frm.ToolStripButton2.PerformClick()
+                   Assert.False(ifTipSave)
+               End Using
+               Assert.Equal({Mod_Info.Info(Mod_Info.info_Text.确定删除该曲线吗), Mod_Info.Info(Mod_Info.info_Text.文件保存成功)}, msg.ToArray())
+
+               ' Read back from the file and pick the curve.
+               xmlDoc = New XmlDocument()
+               xmlDoc.Load(path)
+               Using frm As New frm_SelectCurve
+                   frm.Show()
+                   Assert.Equal(2, frm.DataGridView1.RowCount)
+                   Assert.Equal("VDO 5bar", frm.DataGridView1.Rows(0).Cells(2).Value)
+                   frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(0).Cells(0)
+                   frm.ToolStripButton10.PerformClick()
+                   Assert.Equal(DialogResult.OK, frm.DialogResult)
+               End Using
+               Assert.Equal(Curve_Type.LevelCurve, selectCurve.CurveType)
+               Assert.Equal("VDO 5bar", selectCurve.CurveNameNode.InnerText)
+               Assert.Equal(New Point(140, 90), selectCurve.PointXY(7))
+               Assert.Equal(0, GetNode(xmlDoc, "Curve/TempCurve").ChildNodes.Count)
+               Assert.Equal(0, GetNode(xmlDoc, "Curve/PressCurve").ChildNodes.Count)
+               Return 0
+           End Function)
+        IO.File.Delete(path)
+    End Sub
+
+    ''' <summary>An empty name and a point left of the one before are refused with their message.</summary>
+    <Fact>
+    Public Sub CurveWithoutNameOrWithFallingXIsRefused()
+        Ui(Function()
+               xmlDoc = New XmlDocument()
+               xmlDoc.LoadXml("<Curve><TempCurve /><PressCurve /><LevelCurve /></Curve>")
+               selectCurve = New CurveInfo
+               Dim msg As New List(Of String)
+               Using f As New frm_AddCurve
+                   f.Show()
+                   OkNextMessage(msg)
+                   FillCurve(f, "", Curve_Type.TempCurve, {0, 1, 2, 3, 4, 5, 6, 7}, {0, 0, 0, 0, 0, 0, 0, 0})
+                   OkNextMessage(msg)
+                   FillCurve(f, "PT100", Curve_Type.TempCurve, {0, 1, 2, 3, 2, 5, 6, 7}, {0, 0, 0, 0, 0, 0, 0, 0})
+                   Assert.NotEqual(DialogResult.Yes, f.DialogResult)
+               End Using
+               Assert.Equal({Mod_Info.Info(Mod_Info.info_Text.请输入曲线名称), Mod_Info.Info(Mod_Info.info_Text.该点的坐标不能小于前一个坐标点)}, msg.ToArray())
+               Assert.Equal(0, GetNode(xmlDoc, "Curve/TempCurve").ChildNodes.Count)
+               Return 0
+           End Function)
+    End Sub
 End Class

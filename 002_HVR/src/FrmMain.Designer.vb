@@ -29,6 +29,7 @@ Partial Class FrmMain
         Me.btnConnect = New System.Windows.Forms.Button()
         Me.lblModel = New System.Windows.Forms.Label()
         Me.btnPrinter = New System.Windows.Forms.Button()
+        Me.btnCurve = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lblCom
@@ -102,6 +103,12 @@ Partial Class FrmMain
         Me.btnPrinter.Name = "btnPrinter"
         Me.btnPrinter.Size = New System.Drawing.Size(115, 26)
         '
+        'btnCurve
+        '
+        Me.btnCurve.Location = New System.Drawing.Point(133, 200)
+        Me.btnCurve.Name = "btnCurve"
+        Me.btnCurve.Size = New System.Drawing.Size(115, 26)
+        '
         'FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -118,6 +125,7 @@ Partial Class FrmMain
         Me.Controls.Add(Me.btnConnect)
         Me.Controls.Add(Me.lblModel)
         Me.Controls.Add(Me.btnPrinter)
+        Me.Controls.Add(Me.btnCurve)
         Me.Name = "FrmMain"
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -134,5 +142,6 @@ Partial Class FrmMain
     Friend WithEvents btnConnect As System.Windows.Forms.Button
     Friend WithEvents lblModel As System.Windows.Forms.Label
     Friend WithEvents btnPrinter As System.Windows.Forms.Button
+    Friend WithEvents btnCurve As System.Windows.Forms.Button
 
 End Class
