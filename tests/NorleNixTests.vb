@@ -10,6 +10,15 @@ Imports HVR.Define
 ''' library and the cloud link (to the relay stand-in in front of the device stand-in).
 ''' </summary>
 Public Class NorleNixTests
+    Private Const RelayPort As Integer = 5080
+    Private Shared ReadOnly Relay As Device.Relay = StartRelay()
+
+    Private Shared Function StartRelay() As Device.Relay
+        Dim r As New Device.Relay(Dev, "YM620")
+        r.Start(RelayPort)
+        Return r
+    End Function
+
     ''' <summary>
     ''' Answers the next modal window (a dialog or a message box) that opens on the program's
     ''' thread, as a user would; called on that thread before the click that opens it.
@@ -183,6 +192,48 @@ Public Class NorleNixTests
                End Using
                Assert.Equal({Mod_Info.Info(Mod_Info.info_Text.请输入曲线名称), Mod_Info.Info(Mod_Info.info_Text.该点的坐标不能小于前一个坐标点)}, msg.ToArray())
                Assert.Equal(0, GetNode(xmlDoc, "Curve/TempCurve").ChildNodes.Count)
+               Return 0
+           End Function)
+    End Sub
+
+    ''' <summary>
+    ''' Started from a CloudStartiGMP6: link, the program reads the model and a long block of
+    ''' registers over Cloud (93 registers a request) through the relay.
+    ''' </summary>
+    <Fact>
+    Public Sub CloudReadsRegistersThroughTheRelay()
+        For i As Integer = 0 To 149
+            Dev.Registers(2000 + i) = CUShort(i * 3 + 1)
+        Next
+        Ui(Function()
+               ReadCloudLink("CloudStartiGMP6:?url=" & Uri.EscapeDataString("http://127.0.0.1:" & RelayPort & "/") & "&id=YM620&guid=s1&name=HVR620")
+               Assert.Equal("HVR620", Mod_HTTP.Cloud_ContrName)
+               Assert.True(Open("Cloud"))
+               CurrentMonitorModuleName = ""
+               Assert.True(ReadMoudleInfo())
+               Assert.Equal("HVR620", CurrentMonitorModuleName)
+               Assert.True(ReadWriteData(ModAddr, 3, 2000, 150))
+               For i As Integer = 0 To 149
+                   Assert.Equal(CUShort(i * 3 + 1), InData(i))
+               Next
+               Return 0
+           End Function)
+    End Sub
+
+    ''' <summary>A modem the relay does not know fails the read with the relay's message, in the language set.</summary>
+    <Fact>
+    Public Sub CloudUnknownModemFailsWithItsMessage()
+        Ui(Function()
+               ReadCloudLink("CloudStartiGMP6:?url=" & Uri.EscapeDataString("http://127.0.0.1:" & RelayPort & "/") & "&id=YM999&guid=s2&name=HVR620")
+               Assert.True(Open("Cloud"))
+               NorleNix.Common.Language = NorleNix.Common._Language.繁体中文
+               Try
+                   Assert.False(ReadWriteData(ModAddr, 3, 122, 1))
+                   Assert.True(NorleNix.Common.ComData_Err)
+                   Assert.Equal("雲猫未注册", Mod_HTTP.Cloud_RetrunData.errorMsg)
+               Finally
+                   NorleNix.Common.Language = NorleNix.Common._Language.简体中文
+               End Try
                Return 0
            End Function)
     End Sub

@@ -47,7 +47,7 @@ Public Module Mod_HTTP
                
             End Select
         Else
-            If Common.Language = Common._Language.简体中文 Then
+            If Common.Language = Common._Language.繁体中文 Then
                 Select Case errorKeyStr
                     Case hostiderror001
                         Return "設備不在綫"
@@ -128,7 +128,10 @@ Public Module Mod_HTTP
                 newStream.Write(byteData, 0, byteData.Length)
                 newStream.Close()
                 streamReader = New StreamReader(request.GetResponse.GetResponseStream())
-                Return streamReader.ReadToEnd
+                ' Closing the reader frees the response's connection; a server takes two at once.
+                Using streamReader
+                    Return streamReader.ReadToEnd
+                End Using
             Catch ex As WebException
                 Return ex.Message
             Catch exc As Exception

@@ -815,6 +815,25 @@ L1:
     End Function
 
 
+    ''' <summary>
+    ''' Reads the CloudStartiGMP6: link that QueryRegistry has the program started with:
+    ''' CloudStartiGMP6:?url=(relay server URL)&amp;id=(modem ID)&amp;guid=(session)&amp;name=(controller),
+    ''' each value URL-encoded. Any other argument is left alone.
+    ''' </summary>
+    Public Sub ReadCloudLink(ByVal link As String)
+        If Not link.StartsWith("CloudStartiGMP6:", StringComparison.OrdinalIgnoreCase) Then Exit Sub
+        For Each pair As String In Mid(link, InStr(link, "?") + 1).Split("&"c)
+            Dim kv() As String = pair.Split(New Char() {"="c}, 2)
+            If kv.Length < 2 Then Continue For
+            Select Case kv(0).ToLower
+                Case "url" : Mod_HTTP.CloudServer_URL = Uri.UnescapeDataString(kv(1))
+                Case "id" : Mod_HTTP.YunMaoID = Uri.UnescapeDataString(kv(1))
+                Case "guid" : Mod_HTTP.GuidStr = Uri.UnescapeDataString(kv(1))
+                Case "name" : Mod_HTTP.Cloud_ContrName = Uri.UnescapeDataString(kv(1))
+            End Select
+        Next
+    End Sub
+
     Public Sub QueryRegistry(Optional ByVal TipError As Boolean = True)
 
         Dim strPath As String

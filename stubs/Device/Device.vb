@@ -173,12 +173,20 @@ Public Class Device
 End Class
 
 Module DeviceMain
-    ''' <summary>Device.exe [model] : runs until stopped.</summary>
+    ''' <summary>
+    ''' Device.exe [model [relayPort modemId ...]] : runs until stopped. With a port, the cloud
+    ''' relay stand-in serves the device on http://127.0.0.1:relayPort/ for the modem IDs given.
+    ''' </summary>
     Sub Main(ByVal args() As String)
         Dim model As UShort = If(args.Length > 0, CUShort(args(0)), CUShort(1000))
         Dim d As New Device(model)
         d.Start()
         Console.WriteLine("Device stand-in, model " & model & ": Modbus TCP on 127.0.0.1:502, RTU over UDP on 127.0.0.1:" & Device.RtuPort)
+        If args.Length > 1 Then
+            Dim r As New Relay(d, args.Skip(2).ToArray())
+            r.Start(CInt(args(1)))
+            Console.WriteLine("Cloud relay stand-in on http://127.0.0.1:" & args(1) & "/ for the modem IDs " & String.Join(" ", args.Skip(2)))
+        End If
         Thread.Sleep(Timeout.Infinite)
     End Sub
 End Module
