@@ -128,7 +128,7 @@ Public Module Mod_HTTP
                 newStream.Write(byteData, 0, byteData.Length)
                 newStream.Close()
                 streamReader = New StreamReader(request.GetResponse.GetResponseStream())
-                ' Closing the reader frees the response's connection; a server takes two at once.
+                ' Closing the reader frees the reply's connection (at most two to a server are open at once).
                 Using streamReader
                     Return streamReader.ReadToEnd
                 End Using
