@@ -37,6 +37,8 @@ Partial Class FrmMain
         Me.BtnCancel = New System.Windows.Forms.Button()
         Me.pnlTop.SuspendLayout()
         Me.pnlBottom.SuspendLayout()
+        Me.btnPrinter = New System.Windows.Forms.Button()
+        Me.btnCurve = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lblCom
@@ -116,6 +118,8 @@ Partial Class FrmMain
         Me.pnlTop.Controls.Add(Me.cboModule)
         Me.pnlTop.Controls.Add(Me.btnConnect)
         Me.pnlTop.Controls.Add(Me.lblModel)
+        Me.pnlTop.Controls.Add(Me.btnPrinter)
+        Me.pnlTop.Controls.Add(Me.btnCurve)
         Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlTop.Name = "pnlTop"
         Me.pnlTop.Size = New System.Drawing.Size(1000, 66)
@@ -162,6 +166,18 @@ Partial Class FrmMain
         Me.BtnCancel.Size = New System.Drawing.Size(80, 24)
         Me.BtnCancel.Visible = False
         '
+        'btnPrinter
+        '
+        Me.btnPrinter.Location = New System.Drawing.Point(700, 5)
+        Me.btnPrinter.Name = "btnPrinter"
+        Me.btnPrinter.Size = New System.Drawing.Size(115, 26)
+        '
+        'btnCurve
+        '
+        Me.btnCurve.Location = New System.Drawing.Point(820, 5)
+        Me.btnCurve.Name = "btnCurve"
+        Me.btnCurve.Size = New System.Drawing.Size(115, 26)
+        '
         'FrmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -195,5 +211,7 @@ Partial Class FrmMain
     Friend WithEvents pnlBottom As System.Windows.Forms.Panel
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnPrinter As System.Windows.Forms.Button
+    Friend WithEvents btnCurve As System.Windows.Forms.Button
 
 End Class
