@@ -1,7 +1,4 @@
 ' TEMPORARY while these forms are assembled (issue 4): removed as each comes into the build.
-Public Class Frm_GenStatus
-    Inherits System.Windows.Forms.Form
-End Class
 Public Class Frm_UserPage_HGM6100N
     Inherits System.Windows.Forms.Form
 End Class

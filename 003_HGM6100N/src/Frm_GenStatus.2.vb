@@ -213,14 +213,14 @@ Partial Public Class Frm_GenStatus
         SetOutputPic(RealTimeByteData(8), 4, PictureBox32)
         ' Right keeps the last two characters of each value and "00" pads it, so 5 shows as 05.
         ' The year gets a literal "20" prefix, and value 75 is appended raw in parentheses.
-        Label118.Text = "20" & Format(Val(Right(RealTimeData(72), 2)), "00") & "-" & _
-            Format(Val(Right(RealTimeData(73), 2)), "00") & "-" & Format(Val(Right(RealTimeData(74), 2)), "00") & "(" & RealTimeData(75) & ")"
-        Label120.Text = Format(Val(Right(RealTimeData(76), 2)), "00") & ":" & Format(Val(Right(RealTimeData(77), 2)), "00") & ":" & Format(Val(Right(RealTimeData(78), 2)), "00")
+        Label118.Text = "20" & Format(Val(Strings.Right(RealTimeData(72), 2)), "00") & "-" & _
+            Format(Val(Strings.Right(RealTimeData(73), 2)), "00") & "-" & Format(Val(Strings.Right(RealTimeData(74), 2)), "00") & "(" & RealTimeData(75) & ")"
+        Label120.Text = Format(Val(Strings.Right(RealTimeData(76), 2)), "00") & ":" & Format(Val(Strings.Right(RealTimeData(77), 2)), "00") & ":" & Format(Val(Strings.Right(RealTimeData(78), 2)), "00")
         ' The raw value is in tenths, so 245 shows as "V 24.5".
         Label15.Text = "V " & Format(RealTimeData(50) / 10, "0.0")
         Label20.Text = "V " & Format(RealTimeData(51) / 10, "0.0")
-        Label24.Text = "20" & Format(Val(Right(RealTimeData(79), 2)), "00") & "-" & _
-            Format(Val(Right(RealTimeData(80), 2)), "00") & "-" & Format(Val(Right(RealTimeData(81), 2)), "00")
+        Label24.Text = "20" & Format(Val(Strings.Right(RealTimeData(79), 2)), "00") & "-" & _
+            Format(Val(Strings.Right(RealTimeData(80), 2)), "00") & "-" & Format(Val(Strings.Right(RealTimeData(81), 2)), "00")
 
         ' Both lists are rebuilt from scratch on every tick from the current bits. The call order
         ' below sets the display order.

@@ -43,6 +43,15 @@ Partial Public Class Frm_GenStatus
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents PictureBox40 As System.Windows.Forms.PictureBox
 
+    ' Input/output captions as Linguister set them, restored when there is no data.
+    Private InputStr(4) As String
+    Private OutputStr(3) As String
+    Private LabelShutdown As String
+    Private LabelAlarm As String
+    ' Shutdown and warning texts of the current tick.
+    Private ShutDownList As New List(Of String)
+    Private AlarmList As New List(Of String)
+
     Private Sub Frm_GenStatus_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.ReadMonitorData = False
     End Sub
