@@ -290,10 +290,10 @@ Public Class DefinePage_HGM6100N
 
             ' DO rows take a whole grid row, so whatever sits in either cell of that row is
             ' deleted and the row is placed at column 0 spanning both columns. DI rows take one
-            ' cell.
+            ' cell. Full-row and mini-row items likewise, as the page load and save read them.
             Select Case UserCtrl.NodeType
                 '   如果是到DO，则选择的列为0
-                Case Enum_NodeType.ToDo, Enum_NodeType.ToDo_Alarm, Enum_NodeType.ToDo_Output
+                Case Enum_NodeType.ToDo, Enum_NodeType.ToDo_Alarm, Enum_NodeType.ToDo_Output, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_UserText, Enum_NodeType.FullRow_UserValue
                     '前一列如果有，删除那个控件
                     If Me.TableLayoutPanel1.GetControlFromPosition(0, TemYIndex) IsNot Nothing Then
                         CType(Me.TableLayoutPanel1.GetControlFromPosition(0, TemYIndex), DefineRow_HGM6100N).DeleteMe()
@@ -309,7 +309,7 @@ Public Class DefinePage_HGM6100N
                         Me.TableLayoutPanel1.SetColumnSpan(UserCtrl, 2)
                     End If
                     TemXIndex = 0
-                Case Enum_NodeType.ToDi, Enum_NodeType.ToDi_Monitor, Enum_NodeType.ToDi_Alarm
+                Case Enum_NodeType.ToDi, Enum_NodeType.ToDi_Monitor, Enum_NodeType.ToDi_Alarm, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_UserText, Enum_NodeType.MiniRow_UserValue
                     Me.TableLayoutPanel1.SetColumnSpan(UserCtrl, 1)
             End Select
 

@@ -46,7 +46,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Layout 0 hides the load, save and reset buttons. Layouts 1 and 2 show them with their
         ' own panel. Any other index leaves the view as it was.
         If ComboBox1.SelectedIndex = 0 Then
@@ -73,7 +73,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Dim F As New OpenFileDialog
         Dim filepath As String
         Dim strValue As String
@@ -120,7 +120,7 @@ Partial Public Class Frm_UserPage_HGM6100N
 
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         Dim FileNo As Integer
         Dim i As Integer
         Dim k As Integer
@@ -165,7 +165,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         End With
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         If ComboBox1.SelectedIndex = 1 Then
             ' Copies the first 60 defaults. InitValue_Config_3000 needs at least that many entries
@@ -182,7 +182,7 @@ Partial Public Class Frm_UserPage_HGM6100N
     ''' <summary>
     ''' Runs once. It fills the two layouts that are not shown and then switches itself off.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         Select Case ComboBox1.SelectedIndex
             Case 0
                 ReadValue(FlowLayoutPanel2, 1, False)
@@ -198,7 +198,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_UserPage_HGM6100N_MouseEnter(sender As Object, e As System.EventArgs)
+    Private Sub Frm_UserPage_HGM6100N_MouseEnter(sender As Object, e As System.EventArgs) Handles Me.MouseEnter
         ' Moving the pointer back onto the form hides the edit buttons of the current row and
         ' page.
         If UserPageDefine_HGM6100N.CurrentRow IsNot Nothing Then
@@ -210,11 +210,11 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub Frm_UserPage_HGM6100N_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_UserPage_HGM6100N_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
         Me.HorizontalScroll.Value = 0
     End Sub
 
-    Private Sub Frm_UserPage_HGM6100N_SizeChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Frm_UserPage_HGM6100N_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
         ' Centres Panel1 when the form is wider. For example, a form 1000 wide with an 800 panel
         ' gives Left 100. Otherwise the panel sits 10 from the left. Scroll is reset first so Left
         ' is measured from the unscrolled origin.

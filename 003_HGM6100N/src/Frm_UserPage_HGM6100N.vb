@@ -200,7 +200,7 @@ Partial Public Class Frm_UserPage_HGM6100N
 #Region "事件过程函数"
 
 #Region "FlowLayoutPanel1事件函数"
-    Private Sub FlowLayoutPanel1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FlowLayoutPanel1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles FlowLayoutPanel1.MouseEnter, FlowLayoutPanel2.MouseEnter, FlowLayoutPanel3.MouseEnter
         ' Moving onto or off the page panel hides the buttons of the current page and current row.
         If UserPageDefine_HGM6100N.CurrentPage IsNot Nothing Then
             UserPageDefine_HGM6100N.CurrentPage.SetButtonVisible(False)
@@ -211,7 +211,7 @@ Partial Public Class Frm_UserPage_HGM6100N
 
     End Sub
 
-    Private Sub FlowLayoutPanel1_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FlowLayoutPanel1_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles FlowLayoutPanel1.MouseLeave, FlowLayoutPanel2.MouseLeave, FlowLayoutPanel3.MouseLeave
         If UserPageDefine_HGM6100N.CurrentPage IsNot Nothing Then
             UserPageDefine_HGM6100N.CurrentPage.SetButtonVisible(False)
         End If
@@ -220,7 +220,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub TreeView1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub TreeView1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TreeView1.DragEnter
 
         'Checks if the data format is compatible with the Treeview class
         If Not (e.Data.GetDataPresent(GetType(DefineRow_HGM6100N))) Then
@@ -243,7 +243,7 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub TreeView1_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
+    Private Sub TreeView1_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles TreeView1.ItemDrag
         Dim SourceNode As TreeNode
         Dim dropEffect As DragDropEffects
         Dim Drv As DefineRow_HGM6100N
@@ -276,16 +276,16 @@ Partial Public Class Frm_UserPage_HGM6100N
         End If
     End Sub
 
-    Private Sub TreeView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TreeView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseMove
 
     End Sub
 
-    Private Sub TreeView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TreeView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseUp
         ' Reset the drag rectangle when the mouse button is raised.
         dragBoxFromMouseDown = Rectangle.Empty
 
     End Sub
-    Private Sub TreeView1_QueryContinueDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.QueryContinueDragEventArgs)
+    Private Sub TreeView1_QueryContinueDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.QueryContinueDragEventArgs) Handles TreeView1.QueryContinueDrag
         Dim controlForm As Form
 
         controlForm = TreeView1.FindForm()
@@ -307,6 +307,197 @@ Partial Public Class Frm_UserPage_HGM6100N
 
 #End Region
 
+#End Region
+
+#Region "窗体过程函数"
+    Private Sub Frm_UserPage_HGM6100N_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            AddComboItem(ComboBox1, UserPageSelect_C, UserPageSelect_TW, UserPageSelect_E)
+            Linguister()
+            LoadTree()
+            ' Item 120 of block 3000 is the theme the controller shows (0 default, 1 OEM, 2 end user).
+            ComboBox1.SelectedIndex = BigConfig_3000.ConfigList(120).IndataValue
+            ' The shown layout is built now; Timer1 builds the other two.
+            Select Case ComboBox1.SelectedIndex
+                Case 0
+                    ReadValue(FlowLayoutPanel1, 0, False)
+                Case 1
+                    ReadValue(FlowLayoutPanel2, 1, False)
+                Case 2
+                    ReadValue(FlowLayoutPanel3, 2, False)
+            End Select
+            Timer1.Enabled = True
+        Catch ex As Exception
+            MsgBox(Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Written on FormClosing: Mono disposes a closing MDI child, emptying its panels, before FormClosed.
+    ''' </summary>
+    Private Sub Frm_UserPage_HGM6100N_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        SaveLayouts()
+    End Sub
+
+    ''' <summary>
+    ''' After a read or a file load (ReadValueFlag) the two layouts are rebuilt from block 3000;
+    ''' otherwise they are written to it.
+    ''' </summary>
+    Private Sub Frm_UserPage_HGM6100N_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Me.Enabled = True Then
+            If (ReadValueFlag = True) Then
+                Try
+                    ComboBox1.SelectedIndex = BigConfig_3000.ConfigList(120).IndataValue
+                    ReadValue(FlowLayoutPanel2, 1, False)
+                    ReadValue(FlowLayoutPanel3, 2, False)
+                Catch ex As Exception
+                    MsgBox(Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
+                End Try
+            Else
+                SaveLayouts()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes layouts 1 and 2 and the chosen theme to block 3000. A layout Timer1 has not built
+    ''' yet is empty and is not written.
+    ''' </summary>
+    Private Sub SaveLayouts()
+        If FlowLayoutPanel2.Controls.Count > 0 Then
+            WriteValue(FlowLayoutPanel2, 1)
+        End If
+        If FlowLayoutPanel3.Controls.Count > 0 Then
+            WriteValue(FlowLayoutPanel3, 2)
+        End If
+        If ComboBox1.SelectedIndex >= 0 Then
+            BigConfig_3000.ConfigList(120).IndataValue = ComboBox1.SelectedIndex
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Copies block 3000 items offset to offset + 59 into UserPageData.
+    ''' </summary>
+    Private Sub GetValue(ByVal offset As Integer)
+        For i As Integer = 0 To UserPageDefine_HGM6100N.UserPageData.Length - 1
+            UserPageDefine_HGM6100N.UserPageData(i) = BigConfig_3000.ConfigList(offset + i).IndataValue
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Copies UserPageData into block 3000 items offset to offset + 59.
+    ''' </summary>
+    Private Sub SetValue(ByVal offset As Integer)
+        For i As Integer = 0 To UserPageDefine_HGM6100N.UserPageData.Length - 1
+            BigConfig_3000.ConfigList(offset + i).IndataValue = UserPageDefine_HGM6100N.UserPageData(i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Arms the node drag that TreeView1_ItemDrag starts.
+    ''' </summary>
+    Private Sub TreeView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseDown
+        Dim dragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - (dragSize.Width \ 2), e.Y - (dragSize.Height \ 2)), dragSize)
+    End Sub
+
+    ''' <summary>
+    ''' The items a page can show, under their groups (Name 0: a group, not draggable). A node's
+    ''' Name is the byte stored in UserPageData for it; 255 and 254 are the full-page markers.
+    ''' </summary>
+    Private TreeItem_Name() As Integer = New Integer() {0, 255, 254, _
+        0, 1, 2, 8, 23, 27, 64, 110, _
+        0, 21, 26, 33, 39, _
+        0, 52, 57, 54, 58, _
+        0, 78, 91, 97, 103, 99, 120, 128, 145, 146, 149, 122, 136, 116, _
+        0, 76, 93, 117, 124, 125, 206, 152, 155, _
+        0, 158, 162, 166, 170, 174, 194, 178, 182, 186, 190}
+    Private TreeItem_Type() As Enum_NodeType = New Enum_NodeType() {Enum_NodeType.NoDragMove, Enum_NodeType.FullPage_Alarm, Enum_NodeType.FullPage_UserPage, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.StatusRow, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.FullRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.MiniRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, Enum_NodeType.FullRow_UserValue, _
+        Enum_NodeType.NoDragMove, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.MiniRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo, Enum_NodeType.FullRow_FixedInfo}
+    Private TreeItem_C() As String = New String() {"整页", "停机报警页", "用户画面", _
+        "状态", "状态行", "机组状态", "日期时间", "市电状态", "开关状态", "发电状态", "维护倒计时", _
+        "市电", "市电UA", "市电频率", "市电相电压", "市电线电压", _
+        "发电", "发电UA", "发电频率", "发电相电压", "发电线电压", _
+        "负载", "三相电流", "A相电流", "B相电流", "C相电流", "负载率", "三相有功功率", "三相功率因数", "总无功功率", "总有功功率", "总视在功率", "平均功率因数", "累计有功电能", "累计无功电能", _
+        "发动机", "转速", "电池电压", "充电电压", "水温", "油压", "液位", "累计运行时间", "累计开机次数", _
+        "输入输出", "输入口1", "输入口2", "输入口3", "输入口4", "输入口5", "急停输入", "输出口1", "输出口2", "输出口3", "输出口4"}
+    Private TreeItem_TW() As String = New String() {"整頁", "停機報警頁", "用戶畫面", _
+        "狀態", "狀態行", "機組狀態", "日期時間", "市電狀態", "開關狀態", "發電狀態", "維護倒計時", _
+        "市電", "市電UA", "市電頻率", "市電相電壓", "市電線電壓", _
+        "發電", "發電UA", "發電頻率", "發電相電壓", "發電線電壓", _
+        "負載", "三相電流", "A相電流", "B相電流", "C相電流", "負載率", "三相有功功率", "三相功率因數", "總無功功率", "總有功功率", "總視在功率", "平均功率因數", "累計有功電能", "累計無功電能", _
+        "發動機", "轉速", "電池電壓", "充電電壓", "水溫", "油壓", "液位", "累計運行時間", "累計開機次數", _
+        "輸入輸出", "輸入口1", "輸入口2", "輸入口3", "輸入口4", "輸入口5", "急停輸入", "輸出口1", "輸出口2", "輸出口3", "輸出口4"}
+    Private TreeItem_E() As String = New String() {"Full pages", "Alarm page", "User picture", _
+        "Status", "Status row", "Genset status", "Date and time", "Mains status", "Switch status", "Gen status", "Maintenance due", _
+        "Mains", "Mains UA", "Mains freq.", "Mains L-N volts", "Mains L-L volts", _
+        "Generator", "Gen UA", "Gen freq.", "Gen L-N volts", "Gen L-L volts", _
+        "Load", "Currents", "Current IA", "Current IB", "Current IC", "Load %", "Active power", "Power factors", "Total kvar", "Total kW", "Total kVA", "Average PF", "Energy kWh", "Energy kvarh", _
+        "Engine", "Speed", "Battery volts", "Charger volts", "Water temp.", "Oil pressure", "Fuel level", "Run time", "Starts", _
+        "Inputs/outputs", "Input 1", "Input 2", "Input 3", "Input 4", "Input 5", "Emergency stop", "Output 1", "Output 2", "Output 3", "Output 4"}
+
+    ''' <summary>
+    ''' Fills ImageList1 (0 group, 1 full page, 2 status, 3 value, 4 input/output) and the tree.
+    ''' </summary>
+    Private Sub LoadTree()
+        Dim ItemText() As String
+        Dim GroupNode As TreeNode = Nothing
+        Dim ImageIndex As Integer
+        ' Items take their group's image: full pages, status, the four value groups, inputs/outputs.
+        Dim GroupImage() As Integer = New Integer() {1, 2, 3, 3, 3, 3, 4}
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
+            ItemText = TreeItem_C
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁體中文 Then
+            ItemText = TreeItem_TW
+        Else
+            ItemText = TreeItem_E
+        End If
+
+        ImageList1.Images.Clear()
+        For Each ImageColor As Color In New Color() {Color.Goldenrod, Color.SteelBlue, Color.SeaGreen, Color.DarkOrange, Color.MediumPurple}
+            Dim bmp As New Bitmap(16, 16)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.FillRectangle(New SolidBrush(ImageColor), 2, 2, 12, 12)
+                g.DrawRectangle(Pens.Black, 2, 2, 11, 11)
+            End Using
+            ImageList1.Images.Add(bmp)
+        Next
+
+        TreeView1.BeginUpdate()
+        TreeView1.Nodes.Clear()
+        For i As Integer = 0 To TreeItem_Name.Length - 1
+            If TreeItem_Name(i) = 0 Then
+                AddNode(TreeView1.Nodes, 0, TreeItem_Type(i), "", ItemText(i))
+                GroupNode = TreeView1.Nodes(TreeView1.Nodes.Count - 1)
+                ImageIndex = GroupImage(TreeView1.Nodes.Count - 1)
+            Else
+                AddNode(GroupNode.Nodes, ImageIndex, TreeItem_Type(i), CStr(TreeItem_Name(i)), ItemText(i))
+            End If
+        Next
+        TreeView1.ExpandAll()
+        TreeView1.EndUpdate()
+    End Sub
+
+    Private Sub Linguister()
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
+            Button1.Text = "恢复默认"
+            Button2.Text = "打开文件"
+            Button3.Text = "保存文件"
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁體中文 Then
+            Button1.Text = "恢復默認"
+            Button2.Text = "打開文件"
+            Button3.Text = "保存文件"
+        Else
+            Button1.Text = "Default"
+            Button2.Text = "Open File"
+            Button3.Text = "Save File"
+        End If
+    End Sub
 #End Region
 
 End Class
