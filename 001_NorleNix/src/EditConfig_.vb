@@ -3,8 +3,9 @@ Namespace Global.UserControl
     ''' <summary>
     ''' Edits one parameter. CValue is the raw register value; the box shows CValue / CNTScale with
     ''' CNumPoint decimals between CNumMin and CNumMax, then the unit and the range text. The track
-    ''' styles move between the raw bounds CTrackMin and CTrackMax; the view styles show the text in
-    ''' CView beside the track. CValueChange is raised whenever the value changes.
+    ''' styles move between the raw bounds CTrackMin and CTrackMax; the view styles show the value as
+    ''' the text in CView beside the track (code may set its own text there). CValueChange is raised
+    ''' whenever the value changes.
     ''' </summary>
     Public Class EditConfig_
         Inherits System.Windows.Forms.UserControl
@@ -203,6 +204,7 @@ Namespace Global.UserControl
             Set(ByVal value As CVType)
                 Me._style = value
                 Me.ArrangeControls()
+                Me.ShowValue()
             End Set
         End Property
 
@@ -212,6 +214,7 @@ Namespace Global.UserControl
             Dim v As Decimal = CDec(Me._value) / Me._scale
             Me.nudValue.Value = Math.Min(Me.nudValue.Maximum, Math.Max(Me.nudValue.Minimum, v))
             Me.trkValue.Value = CInt(Math.Min(Me.trkValue.Maximum, Math.Max(Me.trkValue.Minimum, Me._value)))
+            If Me._style = CVType.CView Then Me.CView = v.ToString("F" & Me.nudValue.DecimalPlaces)
             Me.showing = False
         End Sub
 
