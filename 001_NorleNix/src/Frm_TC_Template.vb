@@ -17,6 +17,7 @@ Public Class Frm_TC_Template
     Protected WithEvents cboType As New ComboBox()
     Protected WithEvents dgvCurve As New DataGridView()
     Protected lblType As New Label()
+    Protected WithEvents btnLibrary As New Button()
     Private showing As Boolean
 
     Public Sub New()
@@ -34,21 +35,25 @@ Public Class Frm_TC_Template
         For i As Integer = 0 To 7
             Me.dgvCurve.Rows(i).Cells(0).Value = i + 1
         Next
+        Me.btnLibrary.SetBounds(12, 300, 120, 26)
         Me.ClientSize = New Size(400, 340)
-        Me.Controls.AddRange(New Control() {Me.lblType, Me.cboType, Me.dgvCurve})
+        Me.Controls.AddRange(New Control() {Me.lblType, Me.cboType, Me.dgvCurve, Me.btnLibrary})
     End Sub
 
     Private Sub Frm_TC_Template_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If Common.Language = Common._Language.简体中文 Then
             Me.lblType.Text = "传感器类型"
+            Me.btnLibrary.Text = "曲线库..."
             Me.dgvCurve.Columns(1).HeaderText = "X (传感器输入)"
             Me.dgvCurve.Columns(2).HeaderText = "Y (值)"
         ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.lblType.Text = "傳感器類型"
+            Me.btnLibrary.Text = "曲綫庫..."
             Me.dgvCurve.Columns(1).HeaderText = "X (傳感器輸入)"
             Me.dgvCurve.Columns(2).HeaderText = "Y (值)"
         Else
             Me.lblType.Text = "Sensor Type"
+            Me.btnLibrary.Text = "Curves..."
             Me.dgvCurve.Columns(1).HeaderText = "X (Sensor Input)"
             Me.dgvCurve.Columns(2).HeaderText = "Y (Value)"
         End If
@@ -83,6 +88,7 @@ Public Class Frm_TC_Template
         Next
         Me.dgvCurve.Columns(1).ReadOnly = fixedCurve
         Me.dgvCurve.Columns(2).ReadOnly = fixedCurve
+        Me.btnLibrary.Enabled = Not fixedCurve
         Me.showing = False
     End Sub
 
@@ -104,6 +110,16 @@ Public Class Frm_TC_Template
             Me.dgvCurve.Rows(i).Cells(2).Value = points(i).Y
         Next
         Me.WriteValue()
+    End Sub
+
+    ''' <summary>Picks a curve from the curve library for the user curve.</summary>
+    Private Sub btnLibrary_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLibrary.Click
+        Try
+            Dim frm As New frm_SelectCurve
+            If frm.ShowDialog() = DialogResult.OK AndAlso selectCurve.PointXY IsNot Nothing Then Me.SetPoints(selectCurve.PointXY)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub cboType_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboType.SelectedIndexChanged
