@@ -231,7 +231,7 @@ Namespace Global.UserControl
             Me.ArrangeControls()
         End Sub
 
-        ''' <summary>Name on the left; the box (or the track) after it; then unit, view and range.</summary>
+        ''' <summary>Name on the left; the box (or the track) after it; then view, unit and range.</summary>
         Private Sub ArrangeControls()
             Dim h As Integer = Me.ClientSize.Height
             Dim x As Integer = Math.Min(250, Me.Width \ 2) + Me._numMove
@@ -248,12 +248,12 @@ Namespace Global.UserControl
                 Me.trkValue.SetBounds(x, 0, 120, h)
                 x += 124
             End If
-            Me.lblUnit.SetBounds(x, 0, Me.lblUnit.PreferredWidth, h)
-            x += Me.lblUnit.PreferredWidth + 4
             If Me.lblView.Visible Then
                 Me.lblView.SetBounds(x, 0, Me.lblView.PreferredWidth, h)
                 x += Me.lblView.PreferredWidth + 4
             End If
+            Me.lblUnit.SetBounds(x, 0, Me.lblUnit.PreferredWidth, h)
+            x += Me.lblUnit.PreferredWidth + 4
             Me.lblRange.SetBounds(x + Me._rangeMove, 0, Me.lblRange.PreferredWidth, h)
         End Sub
     End Class
