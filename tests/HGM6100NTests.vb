@@ -77,6 +77,22 @@ Public Class HGM6100NTests
            End Function)
     End Sub
 
+    ''' <summary>The custom theme page keeps the chosen theme in 3000[120] and shows it again.</summary>
+    <Fact>
+    Public Sub UserPageWritesItsThemeAndShowsItAgain()
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = NewController("HGM6110N/NC/CAN")
+               Dim theme As ComboBox = Find(Of ComboBox)(Open(c, "UserPage"), "ComboBox1")
+               Dim chosen As Integer = (theme.SelectedIndex + 1) Mod theme.Items.Count
+               theme.SelectedIndex = chosen
+               Common.fr.Close()
+               Assert.Equal(CUShort(chosen), HGM6100N.Define_6100N.BigConfig_3000.ConfigList(120).IndataValue)
+               Assert.Equal(chosen, Find(Of ComboBox)(Open(c, "UserPage"), "ComboBox1").SelectedIndex)
+               Common.fr.Close()
+               Return 0
+           End Function)
+    End Sub
+
     ''' <summary>A user curve type keeps its points in 1106; a fixed type shows its own curve.</summary>
     <Fact>
     Public Sub SensorPageKeepsTypeAndUserCurve()
