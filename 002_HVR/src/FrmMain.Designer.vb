@@ -18,6 +18,7 @@ Partial Class FrmMain
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Me.lblCom = New System.Windows.Forms.Label()
         Me.cboCom = New System.Windows.Forms.ComboBox()
         Me.lblIp = New System.Windows.Forms.Label()
@@ -39,6 +40,12 @@ Partial Class FrmMain
         Me.pnlBottom.SuspendLayout()
         Me.btnPrinter = New System.Windows.Forms.Button()
         Me.btnCurve = New System.Windows.Forms.Button()
+        Me.btnRead = New System.Windows.Forms.Button()
+        Me.btnWrite = New System.Windows.Forms.Button()
+        Me.btnOpen = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.btnConvert = New System.Windows.Forms.Button()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
         'lblCom
@@ -148,6 +155,11 @@ Partial Class FrmMain
         '
         Me.pnlBottom.Controls.Add(Me.ProgressBar1)
         Me.pnlBottom.Controls.Add(Me.BtnCancel)
+        Me.pnlBottom.Controls.Add(Me.btnRead)
+        Me.pnlBottom.Controls.Add(Me.btnWrite)
+        Me.pnlBottom.Controls.Add(Me.btnOpen)
+        Me.pnlBottom.Controls.Add(Me.btnSave)
+        Me.pnlBottom.Controls.Add(Me.btnConvert)
         Me.pnlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlBottom.Name = "pnlBottom"
         Me.pnlBottom.Size = New System.Drawing.Size(1000, 30)
@@ -165,6 +177,24 @@ Partial Class FrmMain
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(80, 24)
         Me.BtnCancel.Visible = False
+        '
+        'btnRead .. btnConvert: the controller's commands
+        '
+        Me.btnRead.SetBounds(420, 3, 100, 24)
+        Me.btnRead.Name = "btnRead"
+        Me.btnWrite.SetBounds(525, 3, 100, 24)
+        Me.btnWrite.Name = "btnWrite"
+        Me.btnOpen.SetBounds(630, 3, 100, 24)
+        Me.btnOpen.Name = "btnOpen"
+        Me.btnSave.SetBounds(735, 3, 100, 24)
+        Me.btnSave.Name = "btnSave"
+        Me.btnConvert.SetBounds(840, 3, 120, 24)
+        Me.btnConvert.Name = "btnConvert"
+        '
+        'Timer1: the controller's work cycle
+        '
+        Me.Timer1.Interval = 50
+        Me.Timer1.Enabled = True
         '
         'btnPrinter
         '
@@ -213,5 +243,11 @@ Partial Class FrmMain
     Friend WithEvents BtnCancel As System.Windows.Forms.Button
     Friend WithEvents btnPrinter As System.Windows.Forms.Button
     Friend WithEvents btnCurve As System.Windows.Forms.Button
+    Friend WithEvents btnRead As System.Windows.Forms.Button
+    Friend WithEvents btnWrite As System.Windows.Forms.Button
+    Friend WithEvents btnOpen As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnConvert As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
 End Class

@@ -4,7 +4,10 @@
 '  - Modbus RTU frames with CRC in UDP datagrams on 127.0.0.1, port RtuPort: the path that the
 '    USB HID stand-in and the cloud relay stand-in carry.
 ' Every answer is computed from the request and the registers it holds. Register 122 holds the
-' model code given as the first argument (1000, 620, 410, 610, ...).
+' model code given as the first argument (1000, 620, 410, 610, ...). The values of a model's other
+' registers and coils come from Registers<model>.txt beside the program, where there is one. Started
+' as an HGM6100N (6100), it applies the remote-control commands (function 5 to coils 0-6), keeps a
+' clock in registers 72-78 and takes run time, starts and energy written at 192-199 into 42-49.
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -17,8 +20,96 @@ Public Class Device
     Private udp As UdpClient
     Private ReadOnly gate As New Object
 
+    Private clockOffset As TimeSpan
+
     Public Sub New(ByVal model As UShort)
-        Me.Registers(122) = model
+        Me.Load(model)
+    End Sub
+
+    ''' <summary>Clears the registers and coils and fills them as the model's file gives them.</summary>
+    Public Sub Load(ByVal model As UShort)
+        SyncLock Me.gate
+            Array.Clear(Me.Registers, 0, Me.Registers.Length)
+            Array.Clear(Me.Coils, 0, Me.Coils.Length)
+            Me.clockOffset = TimeSpan.Zero
+            Me.Registers(122) = model
+            Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Registers" & model & ".txt")
+            If Not IO.File.Exists(file) Then Exit Sub
+            For Each line As String In IO.File.ReadAllLines(file)
+                Dim f() As String = line.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                If f.Length = 3 AndAlso f(0) = "c" Then
+                    Me.Coils(CInt(f(1))) = (f(2) = "1")
+                ElseIf f.Length = 2 AndAlso IsNumeric(f(0)) Then
+                    Me.Registers(CInt(f(0))) = CUShort(f(1))
+                End If
+            Next
+        End SyncLock
+    End Sub
+
+    Private ReadOnly Property IsHGM6100N As Boolean
+        Get
+            Return Me.Registers(122) = 6100
+        End Get
+    End Property
+
+    ''' <summary>The HGM6100N's clock, registers 72-78: year (two digits), month, day, weekday, h, min, s.</summary>
+    Private Sub ShowClock()
+        Dim t As Date = Now + Me.clockOffset
+        Dim f() As Integer = {t.Year Mod 100, t.Month, t.Day, t.DayOfWeek, t.Hour, t.Minute, t.Second}
+        For i As Integer = 0 To 6
+            Me.Registers(72 + i) = CUShort(f(i))
+        Next
+    End Sub
+
+    ''' <summary>Sets one field of the clock; a day past the month's end is held back to its last day.</summary>
+    Private Sub SetClock(ByVal reg As Integer, ByVal value As Integer)
+        Me.ShowClock()
+        Me.Registers(reg) = CUShort(value)
+        Dim r() As UShort = Me.Registers
+        Dim y As Integer = 2000 + r(72) Mod 100, m As Integer = Math.Max(1, Math.Min(12, CInt(r(73))))
+        Dim d As Integer = Math.Max(1, Math.Min(Date.DaysInMonth(y, m), CInt(r(74))))
+        Try
+            Me.clockOffset = New Date(y, m, d, r(76), r(77), r(78)) - Now
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An HGM6100N's remote control (function 5, coil = command): 0 start, 1 stop, 3 auto, 4 manual,
+    ''' 5 generator switch, 6 mains switch. The state shows in registers 7-13, 23, 34 and 46-47 and
+    ''' in coils 6/7 (mains/generator on load), 41-43 (auto/manual/stop mode), 57 (fuel), 72 (generator
+    ''' normal).
+    ''' </summary>
+    Private Sub RemoteControl(ByVal command As Integer)
+        Dim running As Boolean = Me.Coils(72)
+        Select Case command
+            Case 0, 1
+                running = (command = 0)
+                If running AndAlso Not Me.Coils(72) Then
+                    Dim starts As Integer = Me.Registers(46) * 10000 + Me.Registers(47) + 1
+                    Me.Registers(46) = CUShort(starts \ 10000)
+                    Me.Registers(47) = CUShort(starts Mod 10000)
+                End If
+                Me.Coils(72) = running
+                Me.Coils(57) = running
+                If Not running Then Me.Coils(7) = False
+                For i As Integer = 7 To 12
+                    Me.Registers(i) = CUShort(If(running, If(i < 10, 230, 400), 0))
+                Next
+                Me.Registers(13) = CUShort(If(running, 500, 0))
+                Me.Registers(23) = CUShort(If(running, 1500, 0))
+                Me.Registers(34) = CUShort(If(running, 9, 0))
+            Case 3, 4
+                Me.Coils(41) = (command = 3)
+                Me.Coils(42) = (command = 4)
+                Me.Coils(43) = False
+            Case 5
+                If running Then Me.Coils(7) = Not Me.Coils(7)
+                If Me.Coils(7) Then Me.Coils(6) = False
+            Case 6
+                Me.Coils(6) = Not Me.Coils(6)
+                If Me.Coils(6) Then Me.Coils(7) = False
+        End Select
     End Sub
 
     ''' <summary>Starts both listeners on background threads.</summary>
@@ -54,6 +145,7 @@ Public Class Device
                 Case 3, 4
                     If n < 1 OrElse n > 125 Then Return {CByte(fn Or &H80), 3}
                     If start + n > 65536 Then Return {CByte(fn Or &H80), 2}
+                    If Me.IsHGM6100N AndAlso start <= 78 AndAlso start + n > 72 Then Me.ShowClock()
                     Dim r(1 + n * 2) As Byte
                     r(0) = fn
                     r(1) = CByte(n * 2)
@@ -74,10 +166,16 @@ Public Class Device
                     Return r
                 Case 5
                     If n <> &HFF00 AndAlso n <> 0 Then Return {CByte(fn Or &H80), 3}
-                    Me.Coils(start) = (n = &HFF00)
+                    If Me.IsHGM6100N AndAlso start <= 6 Then
+                        Me.RemoteControl(start)
+                    Else
+                        Me.Coils(start) = (n = &HFF00)
+                    End If
                     Return pdu.Take(5).ToArray()
                 Case 6
                     Me.Registers(start) = CUShort(n)
+                    If Me.IsHGM6100N AndAlso start >= 72 AndAlso start <= 78 Then Me.SetClock(start, n)
+                    If Me.IsHGM6100N AndAlso start >= 192 AndAlso start <= 199 Then Me.Registers(start - 150) = CUShort(n)
                     Return pdu.Take(5).ToArray()
                 Case Else
                     Return {CByte(fn Or &H80), 1}
