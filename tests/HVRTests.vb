@@ -29,6 +29,7 @@ Public Class HVRTests
     <InlineData("TCP/IP")>
     <InlineData("USB")>
     Public Sub ConnectsAndReadsTheModel(ByVal linkName As String)
+        Dev.Load(620)
         Ui(Function()
                Assert.True(Open(linkName))
                CurrentMonitorModuleName = ""

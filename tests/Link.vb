@@ -5,7 +5,8 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' What the tests share: the device stand-in (model 620) on 127.0.0.1, and one thread on which
+''' What the tests share: the device stand-in on 127.0.0.1 (model 620 at first; a test that needs
+''' a model loads it with Dev.Load), and one thread on which
 ''' every call into the program runs, as on its UI thread (its reply timer is a Forms timer
 ''' pumped by DoEvents).
 ''' </summary>
