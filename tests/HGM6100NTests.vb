@@ -4,25 +4,6 @@ Imports NorleNix
 ''' <summary>The HGM6100N controller as FrmMain joins it: its tree, its pages and their blocks.</summary>
 Public Class HGM6100NTests
 
-    ''' <summary>Creates the controller as FrmMain does and shows its MDI area.</summary>
-    Private Shared Function NewController(ByVal name As String) As HGM6100N.HGM6100N
-        Common.TopLable = New Label()
-        Dim c As New HGM6100N.HGM6100N(name)
-        HGM6100N.My.MyProject.Forms.Frm_MDI.Show()
-        Return c
-    End Function
-
-    ''' <summary>Opens the page of a tree node as a click on the node does.</summary>
-    Private Shared Function Open(ByVal c As Common, ByVal key As String) As Form
-        c.TreeViewEvents(New TreeViewEventArgs(New TreeNode(key) With {.Name = key}))
-        Application.DoEvents()
-        Return Common.fr
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Shared Function Blocks() As UShort()
         Return {HGM6100N.Define_6100N.BigConfig_1000, HGM6100N.Define_6100N.BigConfig_1106, HGM6100N.Define_6100N.BigConfig_2000, HGM6100N.Define_6100N.BigConfig_3000} _
             .SelectMany(Function(b) b.ConfigList.Select(Function(i) i.IndataValue)).ToArray()

@@ -12,6 +12,9 @@ Imports Xunit
 ''' </summary>
 Public Module Link
     Public ReadOnly Dev As Device.Device = StartDevice()
+    ''' <summary>The cloud relay stand-in in front of Dev, for the modem YM620.</summary>
+    Public Const RelayPort As Integer = 5080
+    Public ReadOnly Relay As Device.Relay = StartRelay()
     Private ReadOnly work As New BlockingCollection(Of Action)
 
     Private Function StartDevice() As Device.Device
@@ -25,6 +28,12 @@ Public Module Link
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         Return d
+    End Function
+
+    Private Function StartRelay() As Device.Relay
+        Dim r As New Device.Relay(Dev, "YM620")
+        r.Start(RelayPort)
+        Return r
     End Function
 
     ''' <summary>Runs f on the program's thread and hands back its result or its exception.</summary>
@@ -55,5 +64,90 @@ Public Module Link
             Application.DoEvents()
         Loop
         Return True
+    End Function
+
+    ''' <summary>Creates the controller as FrmMain does and shows its MDI area.</summary>
+    Public Function NewController(ByVal name As String) As HGM6100N.HGM6100N
+        NorleNix.Common.TopLable = New Label()
+        Dim c As New HGM6100N.HGM6100N(name)
+        HGM6100N.My.MyProject.Forms.Frm_MDI.Show()
+        Return c
+    End Function
+
+    ''' <summary>Opens the page of a tree node as a click on the node does.</summary>
+    Public Function Open(ByVal c As NorleNix.Common, ByVal key As String) As Form
+        c.TreeViewEvents(New TreeViewEventArgs(New TreeNode(key) With {.Name = key}))
+        Application.DoEvents()
+        Return NorleNix.Common.fr
+    End Function
+
+    Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal window (a dialog or a message box) that opens on the program's
+    ''' thread, as a user would; called on that thread before the click that opens it.
+    ''' </summary>
+    Public Sub OnNextDialog(ByVal act As Action(Of Form))
+        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If Not known.Contains(f) AndAlso f.Visible Then
+                                       t.Stop()
+                                       act(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box with OK and returns its text through msg.</summary>
+    Public Sub OkNextMessage(ByVal msg As List(Of String))
+        OnNextDialog(Sub(f)
+                         msg.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                         f.DialogResult = DialogResult.OK
+                     End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the controller's work cycle as FrmMain's timer does, until done holds (at most 300
+    ''' passes), with the host's progress bar and cancel button; each message box it shows is
+    ''' answered OK, and the texts are handed back. Any other dialog goes to answer, or is cancelled.
+    ''' </summary>
+    Public Function Cycle(ByVal c As NorleNix.Common, ByVal done As Func(Of Boolean), Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim msgs As New List(Of String)
+        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim field = Function(f As Form) f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If known.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
+                                   known.Add(f)
+                                   If field(f) IsNot Nothing Then
+                                       msgs.Add(CStr(field(f).GetValue(f)))
+                                       f.DialogResult = DialogResult.OK
+                                   ElseIf answer IsNot Nothing Then
+                                       answer(f)
+                                   Else
+                                       f.DialogResult = DialogResult.Cancel
+                                   End If
+                                   Exit For
+                               Next
+                           End Sub
+        NorleNix.Common.ProgressBar = HVR.My.MyProject.Forms.FrmMain.ProgressBar1
+        NorleNix.Common.BtnCancel = HVR.My.MyProject.Forms.FrmMain.BtnCancel
+        t.Start()
+        Try
+            For i As Integer = 1 To 300
+                c.Main_Cycle()
+                If done() Then Exit For
+            Next
+        Finally
+            t.Stop()
+        End Try
+        Return msgs
     End Function
 End Module

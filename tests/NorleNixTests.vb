@@ -10,42 +10,6 @@ Imports HVR.Define
 ''' library and the cloud link (to the relay stand-in in front of the device stand-in).
 ''' </summary>
 Public Class NorleNixTests
-    Private Const RelayPort As Integer = 5080
-    Private Shared ReadOnly Relay As Device.Relay = StartRelay()
-
-    Private Shared Function StartRelay() As Device.Relay
-        Dim r As New Device.Relay(Dev, "YM620")
-        r.Start(RelayPort)
-        Return r
-    End Function
-
-    ''' <summary>
-    ''' Answers the next modal window (a dialog or a message box) that opens on the program's
-    ''' thread, as a user would; called on that thread before the click that opens it.
-    ''' </summary>
-    Private Shared Sub OnNextDialog(ByVal act As Action(Of Form))
-        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If Not known.Contains(f) AndAlso f.Visible Then
-                                       t.Stop()
-                                       act(f)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
-    ''' <summary>Answers the next message box with OK and returns its text through msg.</summary>
-    Private Shared Sub OkNextMessage(ByVal msg As List(Of String))
-        OnNextDialog(Sub(f)
-                         msg.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                         f.DialogResult = DialogResult.OK
-                     End Sub)
-    End Sub
-
     Private Shared Function Find(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
@@ -202,6 +166,7 @@ Public Class NorleNixTests
     ''' </summary>
     <Fact>
     Public Sub CloudReadsRegistersThroughTheRelay()
+        Dev.Load(620)
         For i As Integer = 0 To 149
             Dev.Registers(2000 + i) = CUShort(i * 3 + 1)
         Next

@@ -386,6 +386,10 @@ Public Class HGM6100N
                 ' Block 1106 starts at field 106, so its entry 0 is characters 541-545.
                 Define_6100N.BigConfig_1106.ConfigList(i).IndataValue = Val(Mid(tempStr, (i + 106) * 5 + 11, 5))
             Next
+            ' The open page shows the converted values first, so that SaveFile's toggle of it keeps them.
+            Define_6100N.ReadValueFlag = True
+            fr.Enabled = False
+            fr.Enabled = True
             ' Drops the last four characters and picks the first unused suffix: "old.cfg" becomes
             ' "old_1.hgm", or "old_2.hgm" if that exists. Blocks 2000 and 3000 are saved with
             ' their current values.
