@@ -29,10 +29,8 @@ Public Class Frm_PF
 
     Private Sub ReadValue()
         Try
-            ' Panel1 is only ever disabled here; nothing on this form enables it again.
-            If BigConfig_1000.ConfigList.Item(13).IndataValue = 0 Then
-                Panel1.Enabled = False
-            End If
+            ' Panel1 is disabled while 1000(13) is 0 and enabled again when it is not.
+            Panel1.Enabled = (BigConfig_1000.ConfigList.Item(13).IndataValue <> 0)
             ' Items 3, 60 and 61 go through Cint16 here and Cuint16 in WriteValue. The voltage
             ' limits can be negative, down to -100 tenths of a volt, so keep the two conversions
             ' paired for these items.
