@@ -7,7 +7,8 @@
 ' model code given as the first argument (1000, 620, 410, 610, ...). The values of a model's other
 ' registers and coils come from Registers<model>.txt beside the program, where there is one. Started
 ' as an HGM6100N (6100), it applies the remote-control commands (function 5 to coils 0-6), keeps a
-' clock in registers 72-78 and takes run time, starts and energy written at 192-199 into 42-49.
+' clock in registers 72-78, takes run time, starts and energy written at 192-199 into 42-49, and
+' keeps the start-up picture that functions 9 and 10 write (Picture).
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -16,6 +17,8 @@ Public Class Device
     Public Const RtuPort As Integer = 5020
     Public Registers(65535) As UShort
     Public Coils(65535) As Boolean
+    ''' <summary>The HGM6100N's start-up picture: the bytes function 10 writes, at their offsets.</summary>
+    Public Picture(65535) As Byte
     Private tcp As TcpListener
     Private udp As UdpClient
     Private ReadOnly gate As New Object
@@ -31,6 +34,7 @@ Public Class Device
         SyncLock Me.gate
             Array.Clear(Me.Registers, 0, Me.Registers.Length)
             Array.Clear(Me.Coils, 0, Me.Coils.Length)
+            Array.Clear(Me.Picture, 0, Me.Picture.Length)
             Me.clockOffset = TimeSpan.Zero
             Me.Registers(122) = model
             Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Registers" & model & ".txt")
@@ -132,12 +136,20 @@ Public Class Device
     End Sub
 
     ''' <summary>
-    ''' Answers one PDU (function code first, no address, no CRC). Functions 1, 3, 4, 5 and 6;
-    ''' anything else gets exception 1, an address past the end exception 2.
+    ''' Answers one PDU (function code first, no address, no CRC). Functions 1, 3, 4, 5 and 6,
+    ''' and the HGM6100N's picture functions as ReadWritePic sends them, each echoed: 9 with a
+    ''' command (0 erases the picture, 1 and 2 begin and end it), 10 with an offset, a count and
+    ''' that many bytes. Anything else gets exception 1, an address past the end exception 2.
     ''' </summary>
     Public Function Answer(ByVal pdu() As Byte) As Byte()
         Dim fn As Byte = pdu(0)
         If pdu.Length < 5 Then Return {CByte(fn Or &H80), 3}
+        If fn = 10 AndAlso Me.IsHGM6100N AndAlso pdu.Length = 4 + pdu(3) Then
+            SyncLock Me.gate
+                Array.Copy(pdu, 4, Me.Picture, (CInt(pdu(1)) << 8) + pdu(2), pdu(3))
+            End SyncLock
+            Return pdu
+        End If
         Dim start As Integer = (CInt(pdu(1)) << 8) + pdu(2)
         Dim n As Integer = (CInt(pdu(3)) << 8) + pdu(4)
         SyncLock Me.gate
@@ -176,6 +188,10 @@ Public Class Device
                     Me.Registers(start) = CUShort(n)
                     If Me.IsHGM6100N AndAlso start >= 72 AndAlso start <= 78 Then Me.SetClock(start, n)
                     If Me.IsHGM6100N AndAlso start >= 192 AndAlso start <= 199 Then Me.Registers(start - 150) = CUShort(n)
+                    Return pdu.Take(5).ToArray()
+                Case 9
+                    If Not Me.IsHGM6100N Then Return {CByte(fn Or &H80), 1}
+                    If n = 0 Then Array.Clear(Me.Picture, 0, Me.Picture.Length)
                     Return pdu.Take(5).ToArray()
                 Case Else
                     Return {CByte(fn Or &H80), 1}

@@ -1,0 +1,189 @@
+Imports Xunit
+Imports NorleNix
+
+''' <summary>
+''' The HGM6100N's module, input, output, maintenance and event log pages against the device
+''' stand-in (USB), with the controller's work cycle run as FrmMain's timer runs it.
+''' </summary>
+Public Class HGM6100NPagesTests
+
+    ''' <summary>The link and the controller as FrmMain makes them, with no command pending.</summary>
+    Private Shared Function Connect() As HGM6100N.HGM6100N
+        Dev.Load(6100)
+        Assert.True(Open("USB"))
+        Common.Language = Common._Language.Chinese
+        Common.TopLable = New Label()
+        Common.ProgressBar = New ProgressBar()
+        Common.BtnCancel = New Button()
+        Common.ComCmd = New Common._ComCmd()
+        Dim c As New HGM6100N.HGM6100N("HGM6120N/NC/CAN")
+        HGM6100N.My.MyProject.Forms.Frm_MDI.Show()
+        Return c
+    End Function
+
+    Private Shared Function OpenPage(ByVal c As Common, ByVal key As String) As Form
+        c.TreeViewEvents(New TreeViewEventArgs(New TreeNode(key) With {.Name = key}))
+        Application.DoEvents()
+        Return Common.fr
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal windows that open on the program's thread (message boxes, whose texts
+    ''' go to msgs, or file dialogs, whose OK is their accept button), one result each, in turn.
+    ''' </summary>
+    Private Shared Sub AnswerNext(ByVal msgs As List(Of String), ByVal ParamArray results() As DialogResult)
+        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim n As Integer = 0
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If Not known.Contains(f) AndAlso f.Visible Then
+                                       known.Add(f)
+                                       Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       If msgs IsNot Nothing AndAlso text IsNot Nothing Then msgs.Add(CStr(text.GetValue(f)))
+                                       If text Is Nothing AndAlso f.AcceptButton IsNot Nothing AndAlso results(n) = DialogResult.OK Then
+                                           f.AcceptButton.PerformClick()
+                                       Else
+                                           f.DialogResult = results(n)
+                                       End If
+                                       n += 1
+                                       If n = results.Length Then t.Stop()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Runs the work cycle until the command is done (its flag cleared), answering its closing message with OK.</summary>
+    Private Shared Function RunCycle(ByVal c As Common, ByVal pending As Func(Of Boolean)) As List(Of String)
+        Dim msgs As New List(Of String)
+        AnswerNext(msgs, DialogResult.OK)
+        Dim t0 As Date = Now
+        Do While pending() AndAlso Now < t0.AddSeconds(20)
+            c.Main_Cycle()
+            Application.DoEvents()
+        Loop
+        Assert.False(pending())
+        Return msgs
+    End Function
+
+    Private Shared Function GetValue(ByVal ctl As Control) As Long
+        If TypeOf ctl Is ComboBox Then Return CType(ctl, ComboBox).SelectedIndex
+        Return CType(ctl, UserControl.EditConfig_).CValue
+    End Function
+
+    Private Shared Sub SetValue(ByVal ctl As Control, ByVal value As Long)
+        If TypeOf ctl Is ComboBox Then CType(ctl, ComboBox).SelectedIndex = CInt(value) Else CType(ctl, UserControl.EditConfig_).CValue = value
+    End Sub
+
+    ''' <summary>
+    ''' A read of the configuration shows the device's value on the open page; an item changed on
+    ''' the page reaches its register with the next write.
+    ''' </summary>
+    <Theory>
+    <InlineData("Module", "ComboBox1", 1070, 2, 1)>
+    <InlineData("Module", "EditConfig_2", 2027, 25, 5)>
+    <InlineData("Input", "EditConfig_3", 1063, 35, 150)>
+    <InlineData("Input", "ComboBox8", 1036, 1, 0)>
+    <InlineData("Output", "ComboBox4", 1055, 9, 12)>
+    <InlineData("Maintenance", "ComboBox1", 2021, 1, 0)>
+    Public Sub PageReadsAndWritesItsItem(ByVal key As String, ByVal name As String, ByVal register As Integer, ByVal onDevice As Integer, ByVal written As Integer)
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = Connect()
+               Dim ctl As Control = Find(Of Control)(OpenPage(c, key), name)
+               Dev.Registers(register) = CUShort(onDevice)
+               Common.ComCmd.RConfig = True
+               RunCycle(c, Function() Common.ComCmd.RConfig)
+               Assert.Equal(CLng(onDevice), GetValue(ctl))
+               SetValue(ctl, written)
+               Common.ComCmd.WConfig = True
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.模块配置写入完成)}, RunCycle(c, Function() Common.ComCmd.WConfig).ToArray())
+               Assert.Equal(CUShort(written), Dev.Registers(register))
+               Common.fr.Close()
+               Return 0
+           End Function)
+    End Sub
+
+    ''' <summary>
+    ''' The start-up picture chosen on the module page goes to the device with the write, 64 rows of
+    ''' 16 bytes, dark dots set; without USB it is refused with the message.
+    ''' </summary>
+    <Fact>
+    Public Sub ModulePageSendsTheStartupPicture()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "pic_" & Guid.NewGuid.ToString("N") & ".png")
+        Using bmp As New Bitmap(128, 64)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                g.FillRectangle(Brushes.Black, 0, 0, 12, 2)
+            End Using
+            bmp.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = Connect()
+               Dim page As HGM6100N.Frm_Module = CType(OpenPage(c, "Module"), HGM6100N.Frm_Module)
+               page.OpenFileDialog1.FileName = file
+               AnswerNext(Nothing, DialogResult.OK)
+               page.Button1.PerformClick()
+               Assert.True(Common.ComCmd.WritePicture)
+               Common.ComCmd.WConfig = True
+               RunCycle(c, Function() Common.ComCmd.WConfig)
+               Dim expected(1023) As Byte
+               expected(0) = &HFF : expected(1) = &HF0 : expected(16) = &HFF : expected(17) = &HF0
+               Assert.Equal(expected, Dev.Picture.Take(1024).ToArray())
+               Common.USB_Com = False
+               Common.ComCmd.WritePicture = False
+               Dim msgs As New List(Of String)
+               AnswerNext(msgs, DialogResult.OK)
+               page.Button1.PerformClick()
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.只能通过USB连接后写入)}, msgs.ToArray())
+               Assert.False(Common.ComCmd.WritePicture)
+               page.Close()
+               Return 0
+           End Function)
+        IO.File.Delete(file)
+    End Sub
+
+    ''' <summary>
+    ''' The event log page reads the device's records (newest first), saves them to a file, clears
+    ''' the device's log after the confirmation, and then has nothing to save.
+    ''' </summary>
+    <Fact>
+    Public Sub EventLogIsReadSavedAndCleared()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "events_" & Guid.NewGuid.ToString("N") & ".txt")
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = Connect()
+               Dim page As HGM6100N.Frm_Event = CType(OpenPage(c, "EventLog"), HGM6100N.Frm_Event)
+               page.Button1.PerformClick()
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.读历史记录成功)}, RunCycle(c, Function() Common.ComCmd.ReadEventLog).ToArray())
+               Assert.Equal({"手动停机|2026-10-08|09:20:05", "高温报警停机|2026-10-08|09:15:20", "手动开机|2026-10-08|08:30:00"},
+                            page.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & "|" & i.SubItems(3).Text & "|" & i.SubItems(4).Text).ToArray())
+
+               Dim msgs As New List(Of String)
+               page.SaveFileDialog1.FileName = file
+               AnswerNext(msgs, DialogResult.OK, DialogResult.OK)
+               page.Button2.PerformClick()
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.保存历史记录成功)}, msgs.ToArray())
+               Assert.Equal(4, IO.File.ReadAllLines(file).Length)
+               Assert.Contains("高温报警停机", IO.File.ReadAllLines(file)(2))
+
+               AnswerNext(Nothing, DialogResult.Yes)
+               page.Button3.PerformClick()
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.清除历史记录成功)}, RunCycle(c, Function() Common.ComCmd.ClrEventLog).ToArray())
+               Assert.Equal({0US, 0US}, Dev.Registers.Skip(10000).Take(2).ToArray())
+               Assert.Empty(page.ListView1.Items)
+
+               msgs.Clear()
+               AnswerNext(msgs, DialogResult.OK)
+               page.Button2.PerformClick()
+               Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.没有要保存的内容)}, msgs.ToArray())
+               page.Close()
+               Return 0
+           End Function)
+        IO.File.Delete(file)
+    End Sub
+End Class
