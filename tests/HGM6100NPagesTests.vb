@@ -109,6 +109,27 @@ Public Class HGM6100NPagesTests
            End Function)
     End Sub
 
+    ''' <summary>The password typed on the module page reaches the device with a write only while Password is ticked.</summary>
+    <Fact>
+    Public Sub ModulePasswordIsWrittenOnlyWhenTicked()
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = Connect()
+               Dim page As HGM6100N.Frm_Module = CType(OpenPage(c, "Module"), HGM6100N.Frm_Module)
+               page.TextBox1.Text = "1234"
+               page.EditConfig_1.CValue = 7
+               Common.ComCmd.WConfig = True
+               RunCycle(c, Function() Common.ComCmd.WConfig)
+               Assert.Equal({7US, 1US, 318US}, Dev.Registers.Skip(1071).Take(3).ToArray())
+               page.CheckBox2.Checked = True
+               Common.ComCmd.WConfig = True
+               RunCycle(c, Function() Common.ComCmd.WConfig)
+               Assert.Equal(1234US, Dev.Registers(1073))
+               page.CheckBox2.Checked = False
+               page.Close()
+               Return 0
+           End Function)
+    End Sub
+
     ''' <summary>
     ''' The start-up picture chosen on the module page goes to the device with the write, 64 rows of
     ''' 16 bytes, dark dots set; without USB it is refused with the message.

@@ -11,8 +11,11 @@ Public Class Frm_Electric
 
     Private Sub Frm_Electric_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Linguister()
-        ' The HGM6110N has no mains.
-        Me.GroupBox1.Visible = (ContrConfigName <> "HGM6110N/NC/CAN")
+        ' The HGM6110N has no mains: the generator takes its place.
+        If ContrConfigName = "HGM6110N/NC/CAN" Then
+            Me.GroupBox1.Visible = False
+            Me.GroupBox2.Location = Me.GroupBox1.Location
+        End If
         Me.Timer1.Enabled = True
     End Sub
 
