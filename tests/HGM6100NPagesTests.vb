@@ -169,6 +169,29 @@ Public Class HGM6100NPagesTests
         IO.File.Delete(file)
     End Sub
 
+    ''' <summary>The monitor pages show what the work cycle polls: the electricity values and the active input.</summary>
+    <Fact>
+    Public Sub MonitorPagesShowTheDevice()
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = Connect()
+               Dim Poll = Function(page As Form)
+                              Dim t0 As Date = Now
+                              Do While Now < t0.AddSeconds(1.5)
+                                  c.Main_Cycle()
+                                  Application.DoEvents()
+                              Loop
+                              Return page
+                          End Function
+               Dim elec As HGM6100N.Frm_Electric = Poll(OpenPage(c, "Electricity Display"))
+               Assert.Equal({"50.0 Hz", "0.0 Hz", "52 A", "0.94"}, {elec.ListView1.Items(6).SubItems(1).Text, elec.ListView2.Items(6).SubItems(1).Text,
+                                                                elec.ListView3.Items(0).SubItems(1).Text, elec.ListView3.Items(9).SubItems(1).Text})
+               Dim input As HGM6100N.Frm_Input = Poll(OpenPage(c, "Input"))
+               Assert.Equal({Color.Silver, Color.Lime, Color.Silver}, {input.Label6.BackColor, input.Label7.BackColor, input.Label8.BackColor})
+               input.Close()
+               Return 0
+           End Function)
+    End Sub
+
     ''' <summary>
     ''' The event log page reads the device's records (newest first), saves them to a file, clears
     ''' the device's log after the confirmation, and then has nothing to save.
