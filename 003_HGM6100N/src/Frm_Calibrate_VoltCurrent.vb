@@ -25,6 +25,49 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
 
+    Private Sub Frm_Calibrate_VoltCurrent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ComCmd.ReadJZData = False
+        ComCmd.ReadMonitorData = False
+    End Sub
+
+    Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The cycle reads the monitor registers and, with them, the calibration registers while
+        ' this form is open.
+        ComCmd.ReadMonitorData = True
+        ComCmd.ReadJZData = True
+        ReadModdataCount = 6
+        SetTempInitValue()
+        SetOilInitValue()
+        SetLevelInitValue()
+        Timer1.Enabled = True
+        Timer1_Tick(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Readings from the monitor registers (RealTimeData), factors from the calibration registers
+    ''' (JZSJData, in the order of Mod_Enum_6100N.Adjust, the offsets the buttons write back to).
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Try
+            RValue.MainVolt = New UInt16() {RealTimeData(0), RealTimeData(1), RealTimeData(2)}    '市电UA..UC
+            RValue.GenVolt = New UInt16() {RealTimeData(7), RealTimeData(8), RealTimeData(9)}     '发电UA..UC
+            RValue.Current = New UInt16() {RealTimeData(14), RealTimeData(15), RealTimeData(16)}  'A..C相电流
+            RValue.SensorD = New UInt16() {RealTimeData(18), RealTimeData(20), RealTimeData(22)}  '水温/油压/液位电阻值
+            RValue.DCVolt = New UInt16() {RealTimeData(24), RealTimeData(25)}                    '电池电压, D正电压
+            RXishu.MainVolt = New UInt16() {JZSJData(0), JZSJData(1), JZSJData(2)}
+            RXishu.GenVolt = New UInt16() {JZSJData(3), JZSJData(4), JZSJData(5)}
+            RXishu.Current = New UInt16() {JZSJData(6), JZSJData(7), JZSJData(8)}
+            RXishu.SensorD = New UInt16() {JZSJData(9), JZSJData(10), JZSJData(11)}
+            RXishu.DCVolt = New UInt16() {JZSJData(12), JZSJData(13)}
+            ' Each reading beside the input its button divides it by, in the input's unit.
+            Label29.Text = GetMonitorValue(RValue.DCVolt(0), 1)
+            Label37.Text = GetMonitorValue(RValue.DCVolt(1), 1)
+            Label47.Text = GetMonitorValue(RValue.SensorD(0), 1)
+            Label21.Text = GetMonitorValue(RValue.SensorD(1), 1)
+        Catch ex As Exception
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Computes all three main voltage factors, flags the out-of-range ones and queues one write
     ''' starting at offset 0 of Addr_Adjust_1084.

@@ -74,6 +74,7 @@ Public Class HGM6100N
                 TV.Nodes.Add("Adjust", "数据校准")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/时间及累计数据")
+                    .Add("DataAdjust", "校准")
                 End With
 
             Case _Language.Traditional
@@ -112,6 +113,7 @@ Public Class HGM6100N
                 TV.Nodes.Add("Adjust", "數據校準")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/時間及累計數據")
+                    .Add("DataAdjust", "校準")
 
                 End With
             Case Else
@@ -151,6 +153,7 @@ Public Class HGM6100N
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Calibration")
 
                 End With
         End Select
