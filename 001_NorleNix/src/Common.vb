@@ -156,6 +156,18 @@ Public Class Common
         Return False
     End Function
 
+    ''' <summary>
+    ''' The controller's register I/O on the open link, for the modules of a model's part: Count
+    ''' registers read from StartAddr (Nothing when the device does not answer), one register written.
+    ''' </summary>
+    Public Overridable Function ReadRegisters(ByVal StartAddr As UShort, ByVal Count As UShort) As UShort()
+        Return Nothing
+    End Function
+
+    Public Overridable Function WriteRegister(ByVal Addr As UShort, ByVal Value As UShort) As Boolean
+        Return False
+    End Function
+
     Public Overridable Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean
         Return False
     End Function

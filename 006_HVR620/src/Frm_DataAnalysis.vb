@@ -35,6 +35,8 @@ Public Class Frm_DataAnalysis
   Private Sub Frm_DataAnalysis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
     Me.DataGridView1.AutoGenerateColumns = False
+    ' Without the new-row line, RowCount in ReadLog counts only records and the export reads no empty row.
+    Me.DataGridView1.AllowUserToAddRows = False
     Me.DataGridView1.Rows.Clear()
     Me.DataGridView1.Refresh()
 
