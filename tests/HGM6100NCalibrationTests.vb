@@ -7,12 +7,6 @@ Imports HGM6100N.Define_6100N
 ''' over USB from the device stand-in, its factors written back to the device.
 ''' </summary>
 Public Class HGM6100NCalibrationTests
-    Implements IDisposable
-
-    ''' <summary>Leaves the device stand-in as the other tests find it (model 620).</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Dev.Load(620)
-    End Sub
 
     ''' <summary>Connects, opens the page from its tree node and cycles until it shows the device's readings and factors.</summary>
     Private Shared Function OpenPage(ByVal c As HGM6100N.HGM6100N) As HGM6100N.Frm_Calibrate_VoltCurrent

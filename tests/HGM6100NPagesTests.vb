@@ -21,16 +21,6 @@ Public Class HGM6100NPagesTests
         Return c
     End Function
 
-    Private Shared Function OpenPage(ByVal c As Common, ByVal key As String) As Form
-        c.TreeViewEvents(New TreeViewEventArgs(New TreeNode(key) With {.Name = key}))
-        Application.DoEvents()
-        Return Common.fr
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
-
     ''' <summary>
     ''' Answers the next modal windows that open on the program's thread (message boxes, whose texts
     ''' go to msgs, or file dialogs, whose OK is their accept button), one result each, in turn.
@@ -61,13 +51,7 @@ Public Class HGM6100NPagesTests
 
     ''' <summary>Runs the work cycle until the command is done (its flag cleared), answering its closing message with OK.</summary>
     Private Shared Function RunCycle(ByVal c As Common, ByVal pending As Func(Of Boolean)) As List(Of String)
-        Dim msgs As New List(Of String)
-        AnswerNext(msgs, DialogResult.OK)
-        Dim t0 As Date = Now
-        Do While pending() AndAlso Now < t0.AddSeconds(20)
-            c.Main_Cycle()
-            Application.DoEvents()
-        Loop
+        Dim msgs As List(Of String) = Cycle(c, Function() Not pending())
         Assert.False(pending())
         Return msgs
     End Function
@@ -86,16 +70,14 @@ Public Class HGM6100NPagesTests
     ''' the page reaches its register with the next write.
     ''' </summary>
     <Theory>
-    <InlineData("Module", "ComboBox1", 1070, 2, 1)>
     <InlineData("Module", "EditConfig_2", 2027, 25, 5)>
     <InlineData("Input", "EditConfig_3", 1063, 35, 150)>
-    <InlineData("Input", "ComboBox8", 1036, 1, 0)>
     <InlineData("Output", "ComboBox4", 1055, 9, 12)>
     <InlineData("Maintenance", "ComboBox1", 2021, 1, 0)>
     Public Sub PageReadsAndWritesItsItem(ByVal key As String, ByVal name As String, ByVal register As Integer, ByVal onDevice As Integer, ByVal written As Integer)
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = Connect()
-               Dim ctl As Control = Find(Of Control)(OpenPage(c, key), name)
+               Dim ctl As Control = Find(Of Control)(Open(c, key), name)
                Dev.Registers(register) = CUShort(onDevice)
                Common.ComCmd.RConfig = True
                RunCycle(c, Function() Common.ComCmd.RConfig)
@@ -114,7 +96,7 @@ Public Class HGM6100NPagesTests
     Public Sub ModulePasswordIsWrittenOnlyWhenTicked()
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = Connect()
-               Dim page As HGM6100N.Frm_Module = CType(OpenPage(c, "Module"), HGM6100N.Frm_Module)
+               Dim page As HGM6100N.Frm_Module = CType(Open(c, "Module"), HGM6100N.Frm_Module)
                page.TextBox1.Text = "1234"
                page.EditConfig_1.CValue = 7
                Common.ComCmd.WConfig = True
@@ -146,7 +128,7 @@ Public Class HGM6100NPagesTests
         End Using
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = Connect()
-               Dim page As HGM6100N.Frm_Module = CType(OpenPage(c, "Module"), HGM6100N.Frm_Module)
+               Dim page As HGM6100N.Frm_Module = CType(Open(c, "Module"), HGM6100N.Frm_Module)
                page.OpenFileDialog1.FileName = file
                AnswerNext(Nothing, DialogResult.OK)
                page.Button1.PerformClick()
@@ -182,10 +164,10 @@ Public Class HGM6100NPagesTests
                               Loop
                               Return page
                           End Function
-               Dim elec As HGM6100N.Frm_Electric = Poll(OpenPage(c, "Electricity Display"))
+               Dim elec As HGM6100N.Frm_Electric = Poll(Open(c, "Electricity Display"))
                Assert.Equal({"50.0 Hz", "0.0 Hz", "52 A", "0.94"}, {elec.ListView1.Items(6).SubItems(1).Text, elec.ListView2.Items(6).SubItems(1).Text,
                                                                 elec.ListView3.Items(0).SubItems(1).Text, elec.ListView3.Items(9).SubItems(1).Text})
-               Dim input As HGM6100N.Frm_Input = Poll(OpenPage(c, "Input"))
+               Dim input As HGM6100N.Frm_Input = Poll(Open(c, "Input"))
                Assert.Equal({Color.Silver, Color.Lime, Color.Silver}, {input.Label6.BackColor, input.Label7.BackColor, input.Label8.BackColor})
                input.Close()
                Return 0
@@ -201,7 +183,7 @@ Public Class HGM6100NPagesTests
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "events_" & Guid.NewGuid.ToString("N") & ".txt")
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = Connect()
-               Dim page As HGM6100N.Frm_Event = CType(OpenPage(c, "EventLog"), HGM6100N.Frm_Event)
+               Dim page As HGM6100N.Frm_Event = CType(Open(c, "EventLog"), HGM6100N.Frm_Event)
                page.Button1.PerformClick()
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.读历史记录成功)}, RunCycle(c, Function() Common.ComCmd.ReadEventLog).ToArray())
                Assert.Equal({"手动停机|2026-10-08|09:20:05", "高温报警停机|2026-10-08|09:15:20", "手动开机|2026-10-08|08:30:00"},

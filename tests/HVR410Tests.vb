@@ -72,10 +72,6 @@ Public Class HVR410Tests
         Return Common.fr
     End Function
 
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return CType(parent.Controls.Find(name, True)(0), T)
-    End Function
-
     ''' <summary>The blocks the model's controller reads and writes.</summary>
     Private Shared Function Blocks(ByVal model As UShort) As HGM6100N.BigConfig()
         If model = 410 Then

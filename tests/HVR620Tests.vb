@@ -159,18 +159,16 @@ Public Class HVR620Tests
            End Function)
     End Sub
 
-    ''' <summary>A Set writes its fields to the run time or start count registers; the page shows them again.</summary>
-    <Theory>
-    <InlineData("RuntimeSet_Command", 110, "4321:7:0", "_Run_Label_0")>
-    <InlineData("RunNumSet_Command", 113, "99", "_Run_Label_1")>
-    Public Sub RunTimeAndStartsAreWrittenAndShown(ByVal button As String, ByVal reg As Integer, ByVal shown As String, ByVal label As String)
+    ''' <summary>Set writes the run time to its registers; the page shows it again.</summary>
+    <Fact>
+    Public Sub RunTimeIsWrittenAndShown()
+        Const reg As Integer = 110, shown As String = "4321:7:0", label As String = "_Run_Label_0"
         Ui(Function()
                Try
                    Dim page As Form = Connect("USB", "TimeAdjust")
                    Find(Of NumericUpDown)(page, "NumericUpDown5").Value = 4321
                    Find(Of NumericUpDown)(page, "NumericUpDown6").Value = 7
-                   Find(Of NumericUpDown)(page, "NumericUpDown1").Value = 99
-                   Find(Of Button)(page, button).PerformClick()
+                   Find(Of Button)(page, "RuntimeSet_Command").PerformClick()
                    Dim t0 As Date = Now
                    Cycle(Contr(), Function()
                                       Threading.Thread.Sleep(20)

@@ -57,16 +57,6 @@ Public Class HVR410
         WorkMain_HVR.Main_BigCycle({Global.HVR410.Define_HVR410.BigConfig_1000, Global.HVR410.Define_HVR410.BigConfig_1100,
                                     Global.HVR410.Define_HVR410.BigConfig_1200, Global.HVR410.Define_HVR410.BigConfig_1400,
                                     Global.HVR410.Define_HVR410.BigConfig_1500, Global.HVR410.Define_HVR410.BigConfig_1800,
-                                    Global.HVR410.Define_HVR410.BigConfig_1900}, AddressOf Me.PageValue)
-    End Sub
-
-    ''' <summary>The open page shows the blocks (True) or puts its values into them (False).</summary>
-    Private Sub PageValue(ByVal Read As Boolean)
-        Global.HVR410.Define_HVR410.ReadValueFlag = Read
-        If fr IsNot Nothing Then
-            fr.Enabled = False
-            fr.Enabled = True
-        End If
-        Global.HVR410.Define_HVR410.ReadValueFlag = False
+                                    Global.HVR410.Define_HVR410.BigConfig_1900}, Sub(v) Global.HVR410.Define_HVR410.ReadValueFlag = v)
     End Sub
 End Class

@@ -42,16 +42,6 @@ Public Class HVR610
 
     Public Overrides Sub Main_Cycle()
         MyBase.Main_Cycle()
-        WorkMain_HVR.Main_BigCycle({Global.HVR620.Define_HVR620.BigConfig_1000, Global.HVR620.Define_HVR620.BigConfig_1400}, AddressOf Me.PageValue)
-    End Sub
-
-    ''' <summary>The open page shows the blocks (True) or puts its values into them (False).</summary>
-    Private Sub PageValue(ByVal Read As Boolean)
-        Global.HVR620.Define_HVR620.ReadValueFlag = Read
-        If fr IsNot Nothing Then
-            fr.Enabled = False
-            fr.Enabled = True
-        End If
-        Global.HVR620.Define_HVR620.ReadValueFlag = False
+        WorkMain_HVR.Main_BigCycle({Global.HVR620.Define_HVR620.BigConfig_1000, Global.HVR620.Define_HVR620.BigConfig_1400}, Sub(v) Global.HVR620.Define_HVR620.ReadValueFlag = v)
     End Sub
 End Class

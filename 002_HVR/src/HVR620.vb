@@ -63,18 +63,8 @@ Public Class HVR620
         WorkMain_HVR.Main_BigCycle({Global.HVR620.Define_HVR620.BigConfig_1000, Global.HVR620.Define_HVR620.BigConfig_1100,
                                     Global.HVR620.Define_HVR620.BigConfig_1200, Global.HVR620.Define_HVR620.BigConfig_1400,
                                     Global.HVR620.Define_HVR620.BigConfig_1500, Global.HVR620.Define_HVR620.BigConfig_1800,
-                                    Global.HVR620.Define_HVR620.BigConfig_1900}, AddressOf Me.PageValue)
+                                    Global.HVR620.Define_HVR620.BigConfig_1900}, Sub(v) Global.HVR620.Define_HVR620.ReadValueFlag = v)
         Global.HVR620.WorkMain_HVR620.Main_BigCycle()
-    End Sub
-
-    ''' <summary>The open page shows the blocks (True) or puts its values into them (False).</summary>
-    Private Sub PageValue(ByVal Read As Boolean)
-        Global.HVR620.Define_HVR620.ReadValueFlag = Read
-        If fr IsNot Nothing Then
-            fr.Enabled = False
-            fr.Enabled = True
-        End If
-        Global.HVR620.Define_HVR620.ReadValueFlag = False
     End Sub
 
     Public Overrides Function ReadRegisters(ByVal StartAddr As UShort, ByVal Count As UShort) As UShort()

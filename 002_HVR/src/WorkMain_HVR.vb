@@ -8,12 +8,20 @@ Module WorkMain_HVR
     Public Frm_MDI_HVR As New Frm_MDI_Template
 
     ''' <summary>
-    ''' Carries out a pending read (ComCmd.RConfig) or write (ComCmd.WConfig) of the blocks.
-    ''' PageValue(True) has the open page show the blocks, PageValue(False) has it put its values
-    ''' into them (the model's ReadValueFlag and a toggle of fr.Enabled). A write first reads what
-    ''' the device holds and sends only the items that differ; CancelFlag stops it.
+    ''' Carries out a pending read (ComCmd.RConfig) or write (ComCmd.WConfig) of the blocks. After a
+    ''' read the open page shows the blocks, before a write it puts its values into them (the
+    ''' model's ReadValueFlag, set through ReadValueFlag, and a toggle of fr.Enabled). A write first
+    ''' reads what the device holds and sends only the items that differ; CancelFlag stops it.
     ''' </summary>
-    Public Sub Main_BigCycle(ByVal Blocks() As HGM6100N.BigConfig, ByVal PageValue As Action(Of Boolean))
+    Public Sub Main_BigCycle(ByVal Blocks() As HGM6100N.BigConfig, ByVal ReadValueFlag As Action(Of Boolean))
+        Dim PageValue = Sub(Read As Boolean)
+                            ReadValueFlag(Read)
+                            If NorleNix.Common.fr IsNot Nothing Then
+                                NorleNix.Common.fr.Enabled = False
+                                NorleNix.Common.fr.Enabled = True
+                            End If
+                            ReadValueFlag(False)
+                        End Sub
         Dim n As Integer = Blocks.Length
         If NorleNix.Common.ComCmd.RConfig Then
             NorleNix.Common.ProgressBar.Visible = True

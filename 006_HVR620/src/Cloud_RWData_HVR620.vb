@@ -37,12 +37,10 @@ Module Cloud_RWData_HVR620
     Public Sub Write_JZData()
         Try
             Cloud_Load_Pic.Visible = True
-            For i As Integer = 0 To JZDataBuf.Length - 1
-                If Not Common.Current.WriteRegister((ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i)) Then
-                    MsgBox(Info(info_Text.写入数据失败) & "-" & Mod_HTTP.Cloud_RetrunData.errorMsg, MsgBoxStyle.Information, Info(info_Text.提示))
-                    Exit Sub
-                End If
-            Next
+            If Not WorkMain_HVR620.WriteJZDataBuf() Then
+                MsgBox(Info(info_Text.写入数据失败) & "-" & Mod_HTTP.Cloud_RetrunData.errorMsg, MsgBoxStyle.Information, Info(info_Text.提示))
+                Exit Sub
+            End If
             Cloud_ReadMonitorData(False)
             MsgBox(Info(info_Text.写数据成功), MsgBoxStyle.Information, Info(info_Text.提示))
         Catch ex As Exception

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The first register of each parameter block: item i of a block is register base + i. The bases
-''' are those of the HVR410's tables ('0x1000, '0x1100, ...).
+''' The first register of each parameter block of the regulators (HVR410 and HVR620), as the headers
+''' of their default tables give them ('0x1000, '0x1100, ...): item i of a block is register base + i.
 ''' </summary>
 Module Mod_Enum_HVR620
     Public Addr_Config_1000 As UShort = &H1000

@@ -14,10 +14,7 @@ Module WorkMain_HVR620
     ''' </summary>
     Public Sub Main_BigCycle()
         If ComCmd.WriteJZData > 0 AndAlso ComStyle <> 4 Then
-            ' The low word of WriteJZData is the first register; JZDataBuf(i) goes to register + i.
-            For i As Integer = 0 To JZDataBuf.Length - 1
-                If Not Common.Current.WriteRegister((ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i)) Then Exit For
-            Next
+            WriteJZDataBuf()
             ComCmd.WriteJZData = 0
         End If
         If ComCmd.ReadMonitorData AndAlso ComStyle <> 4 Then
@@ -84,6 +81,14 @@ Module WorkMain_HVR620
         Common.ProgressBar.Visible = False
         RaiseEvent ReadMoreOverEvent_Small()
     End Sub
+
+    ''' <summary>Writes JZDataBuf(i) to register (WriteJZData's low word) + i; False at the first failure.</summary>
+    Public Function WriteJZDataBuf() As Boolean
+        For i As Integer = 0 To JZDataBuf.Length - 1
+            If Not Common.Current.WriteRegister((ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i)) Then Return False
+        Next
+        Return True
+    End Function
 
     Private Function Unbalance(ByVal a As Double, ByVal b As Double, ByVal c As Double) As String
         Dim Mean As Double = (a + b + c) / 3
