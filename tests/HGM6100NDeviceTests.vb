@@ -249,8 +249,9 @@ Public Class HGM6100NDeviceTests
     End Sub
 
     ''' <summary>
-    ''' Custom Theme opens a .upg file into the shown layout's pages, saves them again word for
-    ''' word, and keeps them in the theme's block when the page closes.
+    ''' Custom Theme opens a .upg file into the shown layout's pages, in place of the old ones, which
+    ''' take no more pointer events; saves them again word for word, and keeps them in the theme's
+    ''' block when the page closes.
     ''' </summary>
     <Fact>
     Public Sub CustomThemeFileOpensAndSaves()
@@ -258,15 +259,21 @@ Public Class HGM6100NDeviceTests
         Directory.CreateDirectory(dir)
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = NewController("HGM6110N/NC/CAN")
+               BigConfig_3000.ConfigList(120).IndataValue = 1
                Dim page As Form = Open(c, "UserPage")
-               Find(Of ComboBox)(page, "ComboBox1").SelectedIndex = 1
                Dim rows As UShort() = Find(Of TreeView)(page, "TreeView1").Nodes.Cast(Of TreeNode)().SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()) _
                    .Where(Function(n) Val(n.Name) > 0 AndAlso n.Tag <> HGM6100N.Enum_NodeType.FullPage_Alarm AndAlso n.Tag <> HGM6100N.Enum_NodeType.FullPage_UserPage) _
                    .Take(2).Select(Function(n) CUShort(Val(n.Name) * 256)).ToArray()
                Dim words As UShort() = rows.Concat(Enumerable.Repeat(0US, 58)).ToArray()
                IO.File.WriteAllLines(Path.Combine(dir, "a.upg"), words.Select(Function(v) CStr(v)))
+               Dim oldPage As Control = Find(Of FlowLayoutPanel)(page, "FlowLayoutPanel2").Controls(0)
+               Dim oldWindows As IntPtr() = {oldPage.Handle, Find(Of TableLayoutPanel)(oldPage, "TableLayoutPanel1").Controls(0).Handle}
                FileNextDialog(Path.Combine(dir, "a.upg"))
                Find(Of Button)(page, "Button2").PerformClick()
+               ' The pointer then enters a window of the old layout: one still there takes the event.
+               For Each target As Control In oldWindows.Select(Function(h) Control.FromHandle(h)).Where(Function(w) w IsNot Nothing)
+                   target.GetType().GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+               Next
                Dim msgs As New List(Of String)
                FileNextDialog(Path.Combine(dir, "b.upg"), msgs)
                Find(Of Button)(page, "Button3").PerformClick()

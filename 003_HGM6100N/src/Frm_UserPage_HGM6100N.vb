@@ -126,7 +126,10 @@ Partial Public Class Frm_UserPage_HGM6100N
             i += 5
         End While
 
-        FLP.Controls.Clear()
+        ' The old pages are disposed, not only removed, so that they take no further pointer events.
+        Do While FLP.Controls.Count > 0
+            FLP.Controls(0).Dispose()
+        Loop
         FLP.SuspendLayout()
         FLP.Controls.AddRange(FLPData.ToArray)
         SetPageID(FLP)
