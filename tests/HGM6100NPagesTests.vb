@@ -175,8 +175,9 @@ Public Class HGM6100NPagesTests
     End Sub
 
     ''' <summary>
-    ''' The event log page reads the device's records (newest first), saves them to a file, clears
-    ''' the device's log after the confirmation, and then has nothing to save.
+    ''' The event log page reads the device's records (newest first; an alarm's with what it found),
+    ''' saves them to a file, clears the device's log after the confirmation, and then has nothing
+    ''' to save.
     ''' </summary>
     <Fact>
     Public Sub EventLogIsReadSavedAndCleared()
@@ -188,6 +189,9 @@ Public Class HGM6100NPagesTests
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.读历史记录成功)}, RunCycle(c, Function() Common.ComCmd.ReadEventLog).ToArray())
                Assert.Equal({"手动停机|2026-10-08|09:20:05", "高温报警停机|2026-10-08|09:15:20", "手动开机|2026-10-08|08:30:00"},
                             page.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & "|" & i.SubItems(3).Text & "|" & i.SubItems(4).Text).ToArray())
+               With HGM6100N.Define_6100N.EventRecord(1)
+                   Assert.Equal({"400", "98", "1500", "26.8", "33"}, {.发电UAB, .水温温度值, .转速, .电池电压, .有功功率})
+               End With
 
                Dim msgs As New List(Of String)
                page.SaveFileDialog1.FileName = file

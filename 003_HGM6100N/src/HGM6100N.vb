@@ -12,13 +12,15 @@ Public Class HGM6100N
 
     ''' <summary>
     ''' ContrMonitorName is always set; ContrConfigName only when ifSetContrName is True. Default
-    ''' labels are applied before the sensor curve points are set up.
+    ''' labels are applied before the sensor curve points are set up. CurrentDiffName is this
+    ''' family's name, which chooses the form of the event log.
     ''' </summary>
     Public Sub New(ByVal _Name As String, Optional ByVal ifSetContrName As Boolean = True)
         If ifSetContrName = True Then
             ContrConfigName = _Name
         End If
         ContrMonitorName = _Name
+        CurrentDiffName = "HGM6100N"
         Initvalue_6100N.SetInitvalue()
         ' The HTTP read flag is cleared only for ComStyle 4.
         If ComStyle = 4 Then
