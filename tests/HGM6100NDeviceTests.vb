@@ -237,18 +237,6 @@ Public Class HGM6100NDeviceTests
     End Sub
 
     ''' <summary>
-    ''' Answers the next file dialog as a user types the path and presses Save or Open; with msgs,
-    ''' the message box that follows is answered OK into it.
-    ''' </summary>
-    Private Shared Sub FileNextDialog(ByVal file As String, Optional ByVal msgs As List(Of String) = Nothing)
-        OnNextDialog(Sub(f)
-                         f.Controls.OfType(Of ComboBox)().First(Function(b) b.GetType() Is GetType(ComboBox) AndAlso b.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                         If msgs IsNot Nothing Then OkNextMessage(msgs)
-                         CType(f.AcceptButton, Button).PerformClick()
-                     End Sub)
-    End Sub
-
-    ''' <summary>
     ''' Custom Theme opens a .upg file into the shown layout's pages, in place of the old ones, which
     ''' take no more pointer events; saves them again word for word, and keeps them in the theme's
     ''' block when the page closes.

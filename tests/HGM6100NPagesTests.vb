@@ -21,34 +21,6 @@ Public Class HGM6100NPagesTests
         Return c
     End Function
 
-    ''' <summary>
-    ''' Answers the next modal windows that open on the program's thread (message boxes, whose texts
-    ''' go to msgs, or file dialogs, whose OK is their accept button), one result each, in turn.
-    ''' </summary>
-    Private Shared Sub AnswerNext(ByVal msgs As List(Of String), ByVal ParamArray results() As DialogResult)
-        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim n As Integer = 0
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If Not known.Contains(f) AndAlso f.Visible Then
-                                       known.Add(f)
-                                       Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       If msgs IsNot Nothing AndAlso text IsNot Nothing Then msgs.Add(CStr(text.GetValue(f)))
-                                       If text Is Nothing AndAlso f.AcceptButton IsNot Nothing AndAlso results(n) = DialogResult.OK Then
-                                           f.AcceptButton.PerformClick()
-                                       Else
-                                           f.DialogResult = results(n)
-                                       End If
-                                       n += 1
-                                       If n = results.Length Then t.Stop()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>Runs the work cycle until the command is done (its flag cleared), answering its closing message with OK.</summary>
     Private Shared Function RunCycle(ByVal c As Common, ByVal pending As Func(Of Boolean)) As List(Of String)
         Dim msgs As List(Of String) = Cycle(c, Function() Not pending())
@@ -129,8 +101,7 @@ Public Class HGM6100NPagesTests
         Ui(Function()
                Dim c As HGM6100N.HGM6100N = Connect()
                Dim page As HGM6100N.Frm_Module = CType(Open(c, "Module"), HGM6100N.Frm_Module)
-               page.OpenFileDialog1.FileName = file
-               AnswerNext(Nothing, DialogResult.OK)
+               FileNextDialog(file)
                page.Button1.PerformClick()
                Assert.True(Common.ComCmd.WritePicture)
                Common.ComCmd.WConfig = True
@@ -141,7 +112,7 @@ Public Class HGM6100NPagesTests
                Common.USB_Com = False
                Common.ComCmd.WritePicture = False
                Dim msgs As New List(Of String)
-               AnswerNext(msgs, DialogResult.OK)
+               OkNextMessage(msgs)
                page.Button1.PerformClick()
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.只能通过USB连接后写入)}, msgs.ToArray())
                Assert.False(Common.ComCmd.WritePicture)
@@ -194,21 +165,20 @@ Public Class HGM6100NPagesTests
                End With
 
                Dim msgs As New List(Of String)
-               page.SaveFileDialog1.FileName = file
-               AnswerNext(msgs, DialogResult.OK, DialogResult.OK)
+               FileNextDialog(file, msgs)
                page.Button2.PerformClick()
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.保存历史记录成功)}, msgs.ToArray())
                Assert.Equal(4, IO.File.ReadAllLines(file).Length)
                Assert.Contains("高温报警停机", IO.File.ReadAllLines(file)(2))
 
-               AnswerNext(Nothing, DialogResult.Yes)
+               OnNextDialog(Sub(f) f.DialogResult = DialogResult.Yes)
                page.Button3.PerformClick()
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.清除历史记录成功)}, RunCycle(c, Function() Common.ComCmd.ClrEventLog).ToArray())
                Assert.Equal({0US, 0US}, Dev.Registers.Skip(10000).Take(2).ToArray())
                Assert.Empty(page.ListView1.Items)
 
                msgs.Clear()
-               AnswerNext(msgs, DialogResult.OK)
+               OkNextMessage(msgs)
                page.Button2.PerformClick()
                Assert.Equal({HGM6100N.Common_6100N.Info(HGM6100N.ParaSet_6100N.info_Text.没有要保存的内容)}, msgs.ToArray())
                page.Close()

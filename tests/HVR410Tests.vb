@@ -9,31 +9,6 @@ Imports NorleNix
 ''' </summary>
 Public Class HVR410Tests
 
-    Private Shared ReadOnly Property Main As HVR.FrmMain
-        Get
-            Return HVR.My.MyProject.Forms.FrmMain
-        End Get
-    End Property
-
-    ''' <summary>Runs one of FrmMain's button handlers, as a click on the button does.</summary>
-    Private Shared Sub Click(ByVal handler As String)
-        GetType(HVR.FrmMain).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {Main, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>
-    ''' Connects from FrmMain over the link, the module left at HVR1000 until the device names it;
-    ''' the progress bar, cancel button and title are FrmMain's, as its Load hands them on.
-    ''' </summary>
-    Private Shared Sub Connect(ByVal link As String)
-        Common.ProgressBar = Main.ProgressBar1
-        Common.BtnCancel = Main.BtnCancel
-        Common.TopLable = Main.TopLable
-        Main.cboModule.Text = "HVR1000"
-        HVR.Define.InitValue(2) = link
-        Main.IpAddr1.IpAddress = "127.0.0.1"
-        Click("btnConnect_Click")
-    End Sub
-
     ''' <summary>
     ''' Gives one of FrmMain's commands, answers its message boxes with OK while the cycle on
     ''' FrmMain's timer carries it out, and returns their texts.
@@ -66,12 +41,6 @@ Public Class HVR410Tests
         Return texts
     End Function
 
-    Private Shared Function Page(ByVal key As String) As Form
-        HVR.Define.CurrentContr.TreeViewEvents(New TreeViewEventArgs(New TreeNode(key) With {.Name = key}))
-        Application.DoEvents()
-        Return Common.fr
-    End Function
-
     ''' <summary>The blocks the model's controller reads and writes.</summary>
     Private Shared Function Blocks(ByVal model As UShort) As HGM6100N.BigConfig()
         If model = 410 Then
@@ -80,11 +49,6 @@ Public Class HVR410Tests
                     HVR410.Define_HVR410.BigConfig_1900}
         End If
         Return {HVR620.Define_HVR620.BigConfig_1000, HVR620.Define_HVR620.BigConfig_1400}
-    End Function
-
-    ''' <summary>The registers that differ from an earlier copy.</summary>
-    Private Shared Function Changed(ByVal before As UShort()) As Integer()
-        Return Enumerable.Range(0, before.Length).Where(Function(i) Dev.Registers(i) <> before(i)).ToArray()
     End Function
 
     ''' <summary>Leaves FrmMain without a controller and the stand-in as Link starts it (model 620).</summary>
@@ -127,7 +91,7 @@ Public Class HVR410Tests
         Ui(Function()
                Try
                    Connect(link)
-                   Dim ed As UserControl.EditConfig_ = Find(Of UserControl.EditConfig_)(Page(key), editor)
+                   Dim ed As UserControl.EditConfig_ = Find(Of UserControl.EditConfig_)(Open(HVR.Define.CurrentContr, key), editor)
                    Assert.NotEqual(CLng(value), ed.CValue)
                    Assert.Equal({HVR.Common.Info(HVR.ParaSet.info_Text.读取配置完成)}, Command("btnRead_Click"))
                    Assert.Equal(CLng(value), ed.CValue)
@@ -144,7 +108,7 @@ Public Class HVR410Tests
                    Assert.Equal(CUShort(value + 1), Dev.Registers(reg))
 
                    Connect(link)
-                   ed = Find(Of UserControl.EditConfig_)(Page(key), editor)
+                   ed = Find(Of UserControl.EditConfig_)(Open(HVR.Define.CurrentContr, key), editor)
                    Assert.NotEqual(CLng(value + 1), ed.CValue)
                    Command("btnRead_Click")
                    Assert.Equal(CLng(value + 1), ed.CValue)
@@ -162,7 +126,7 @@ Public Class HVR410Tests
         Ui(Function()
                Try
                    Connect("USB")
-                   Dim panel As Panel = Find(Of Panel)(Page("PF"), "Panel1")
+                   Dim panel As Panel = Find(Of Panel)(Open(HVR.Define.CurrentContr, "PF"), "Panel1")
                    Command("btnRead_Click")
                    Assert.True(panel.Enabled)
                    Dev.Registers(&H1000 + 13) = 0
@@ -188,7 +152,7 @@ Public Class HVR410Tests
                Try
                    Common.Language = Common._Language.Chinese
                    Main.cboModule.Text = "HVR410"
-                   Dim frm As Form = Page("PIDOption")
+                   Dim frm As Form = Open(HVR.Define.CurrentContr, "PIDOption")
                    Dim choices As ComboBox = Find(Of ComboBox)(frm, "ComboBox2")
                    Assert.Equal(HVR410.ParaSet_HVR410.DropVal_C, choices.Items.Cast(Of String)().ToArray())
                    Dim pic As PictureBox = Find(Of PictureBox)(frm, "PictureBox1")
@@ -212,7 +176,7 @@ Public Class HVR410Tests
         Ui(Function()
                Try
                    Main.cboModule.Text = "HVR410"
-                   Dim frm As Form = Page("Module")
+                   Dim frm As Form = Open(HVR.Define.CurrentContr, "Module")
                    Find(Of CheckBox)(frm, "CheckBox1").Checked = True
                    Dim box As TextBox = Find(Of TextBox)(frm, "TextBox1")
                    box.Text = "12345"
@@ -240,7 +204,7 @@ Public Class HVR410Tests
             Ui(Function()
                    Try
                        Connect("USB")
-                       Find(Of UserControl.EditConfig_)(Page("Module"), "EditConfig_2").CValue = 33
+                       Find(Of UserControl.EditConfig_)(Open(HVR.Define.CurrentContr, "Module"), "EditConfig_2").CValue = 33
                        Dim before As UShort() = CType(Dev.Registers.Clone(), UShort())
                        If silent Then Dev.Stop()
                        Assert.Equal(HVR.Common.Info(CType(message, HVR.ParaSet.info_Text)), Command(handler, cancel).Last())

@@ -9,12 +9,6 @@ Imports NorleNix
 ''' </summary>
 Public Class HVR620Tests
 
-    Private Shared ReadOnly Property Main As HVR.FrmMain
-        Get
-            Return HVR.My.MyProject.Forms.FrmMain
-        End Get
-    End Property
-
     ''' <summary>
     ''' Connects from FrmMain, which chooses the module the device names; the page of the node. The
     ''' tests run the work cycle themselves (Link.Cycle), in place of FrmMain's timer.
@@ -22,14 +16,8 @@ Public Class HVR620Tests
     Private Shared Function Connect(ByVal link As String, ByVal key As String) As Form
         Dev.Load(620)
         Common.Language = Common._Language.Chinese
-        Common.ProgressBar = Main.ProgressBar1
-        Common.BtnCancel = Main.BtnCancel
-        Common.TopLable = Main.TopLable
-        Main.cboModule.Text = "HVR1000"
-        HVR.Define.InitValue(2) = link
-        Main.IpAddr1.IpAddress = "127.0.0.1"
         Main.Timer1.Enabled = False
-        GetType(HVR.FrmMain).GetMethod("btnConnect_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {Main, EventArgs.Empty})
+        Global.Tests.Link.Connect(link)
         Assert.Equal("HVR620", Main.cboModule.Text)
         Return Open(HVR.Define.CurrentContr, key)
     End Function
@@ -137,17 +125,7 @@ Public Class HVR620Tests
                    Dim page As HVR620.Frm_DataAnalysis = Connect("USB", "DataAnalysis")
                    ReadLog(page)
                    Dim msgs As New List(Of String)
-                   OnNextDialog(Sub(f)
-                                    ' Mono's file dialog: the name box of the dialog (its owner), then Save.
-                                    Try
-                                        Dim dlg As Object = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                                        CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg), ComboBox).Text = file
-                                        OkNextMessage(msgs)
-                                        f.AcceptButton.PerformClick()
-                                    Catch ex As Exception
-                                        f.DialogResult = DialogResult.Cancel
-                                    End Try
-                                End Sub)
+                   FileNextDialog(file, msgs)
                    page.Button2.PerformClick()
                    Assert.Equal({HVR620.Common_HVR620.Info(HVR620.ParaSet_HVR620.info_Text.保存历史记录成功)}, msgs)
                    Assert.Equal({"序号,事件类型,事件项目,运行时长", "1,2,5,2024-06-01", "2,1,3,2024-05-06"}, IO.File.ReadAllLines(file))
@@ -228,7 +206,7 @@ Public Class HVR620Tests
                    Find(Of UserControl.EditConfig_)(page, "EditConfig_2").CValue = 35
                    Common.ComCmd.WConfig = True
                    Assert.Equal(HVR.Common.Info(HVR.ParaSet.info_Text.模块配置写入完成), Cycle(Contr(), Function() Not Common.ComCmd.WConfig).Last())
-                   Assert.Equal({&H1803, &H1804}, Enumerable.Range(0, before.Length).Where(Function(i) Dev.Registers(i) <> before(i)).ToArray())
+                   Assert.Equal({&H1803, &H1804}, Changed(before))
                    Assert.Equal({0US, 35US}, Dev.Registers.Skip(&H1803).Take(2).ToArray())
                Finally
                    Leave()

@@ -57,13 +57,43 @@ Public Module Link
     ''' <summary>Chooses the link as FrmMain does and opens it; a TCP connect is waited for.</summary>
     Public Function Open(ByVal link As String) As Boolean
         HVR.Define.InitValue(2) = link
-        HVR.My.MyProject.Forms.FrmMain.IpAddr1.IpAddress = "127.0.0.1"
+        Main.IpAddr1.IpAddress = "127.0.0.1"
         If Not HVR.Common.OpenCom() Then Return False
         Dim t0 As Date = Now
         Do While NorleNix.Common.TCPClient IsNot Nothing AndAlso NorleNix.Common.TCPClient.AsynConnecting AndAlso Now < t0.AddSeconds(5)
             Application.DoEvents()
         Loop
         Return True
+    End Function
+
+    Public ReadOnly Property Main As HVR.FrmMain
+        Get
+            Return HVR.My.MyProject.Forms.FrmMain
+        End Get
+    End Property
+
+    ''' <summary>Runs one of FrmMain's button handlers, as a click on the button does.</summary>
+    Public Sub Click(ByVal handler As String)
+        GetType(HVR.FrmMain).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {Main, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Connects from FrmMain over the link, the module left at HVR1000 until the device names it;
+    ''' the progress bar, cancel button and title are FrmMain's, as its Load hands them on.
+    ''' </summary>
+    Public Sub Connect(ByVal link As String)
+        NorleNix.Common.ProgressBar = Main.ProgressBar1
+        NorleNix.Common.BtnCancel = Main.BtnCancel
+        NorleNix.Common.TopLable = Main.TopLable
+        Main.cboModule.Text = "HVR1000"
+        HVR.Define.InitValue(2) = link
+        Main.IpAddr1.IpAddress = "127.0.0.1"
+        Click("btnConnect_Click")
+    End Sub
+
+    ''' <summary>The registers that differ from an earlier copy.</summary>
+    Public Function Changed(ByVal before As UShort()) As Integer()
+        Return Enumerable.Range(0, before.Length).Where(Function(i) Dev.Registers(i) <> before(i)).ToArray()
     End Function
 
     ''' <summary>Creates the controller as FrmMain does and shows its MDI area.</summary>
@@ -104,6 +134,18 @@ Public Module Link
         t.Start()
     End Sub
 
+    ''' <summary>
+    ''' Answers the next file dialog as a user types the path and presses Save or Open; with msgs,
+    ''' the message box that follows is answered OK into it.
+    ''' </summary>
+    Public Sub FileNextDialog(ByVal file As String, Optional ByVal msgs As List(Of String) = Nothing)
+        OnNextDialog(Sub(f)
+                         f.Controls.OfType(Of ComboBox)().First(Function(b) b.GetType() Is GetType(ComboBox) AndAlso b.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                         If msgs IsNot Nothing Then OkNextMessage(msgs)
+                         CType(f.AcceptButton, Button).PerformClick()
+                     End Sub)
+    End Sub
+
     ''' <summary>Answers the next message box with OK and returns its text through msg.</summary>
     Public Sub OkNextMessage(ByVal msg As List(Of String))
         OnNextDialog(Sub(f)
@@ -137,8 +179,8 @@ Public Module Link
                                    Exit For
                                Next
                            End Sub
-        NorleNix.Common.ProgressBar = HVR.My.MyProject.Forms.FrmMain.ProgressBar1
-        NorleNix.Common.BtnCancel = HVR.My.MyProject.Forms.FrmMain.BtnCancel
+        NorleNix.Common.ProgressBar = Main.ProgressBar1
+        NorleNix.Common.BtnCancel = Main.BtnCancel
         t.Start()
         Try
             For i As Integer = 1 To 300

@@ -1,7 +1,7 @@
 Imports NorleNix
 
 ''' <summary>
-''' The work of the regulator controllers (HVR410, HVR610): the MDI area their pages open in, and
+''' The work of the regulator controllers (HVR410, HVR610, HVR620): the MDI area their pages open in, and
 ''' the reading and writing of a model's parameter blocks through ReadWriteData on the open link.
 ''' </summary>
 Module WorkMain_HVR
