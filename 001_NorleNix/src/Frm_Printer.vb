@@ -187,6 +187,7 @@ Public Class Frm_Printer
             enCoder.QRCodeForegroundColor = Color.Black
 
             ' Kept in the field because PrintPage hands this same bitmap to PrinterBarCode.
+            Dim oldImage As Bitmap = image
             image = enCoder.Encode(txtData.Text)
             Me.PictureBox1.Width = NumPageWidth.Value
             Me.PictureBox1.Height = NumPageHeight.Value
@@ -224,9 +225,13 @@ Public Class Frm_Printer
                 .DrawString(str, PrinterPara.fontU, Brushes.Black, PrinterPara.fontU.Size * 4 + numBarCodeSize.Value + NumStrLeft.Value + NumBarcodeLeft.Value, PrinterPara.fontU.Height + NumStrRowledge.Value - 1 + NumStrTop.Value)
 
             End With
+            g.Dispose()
+            Dim oldBackground As Image = PictureBox1.Image
             PictureBox1.Image = backgroundimage
+            If oldBackground IsNot Nothing Then oldBackground.Dispose()
 
             PictureBox2.Image = image
+            If oldImage IsNot Nothing AndAlso oldImage IsNot image Then oldImage.Dispose()
 
 
         Catch ex As Exception
@@ -328,8 +333,8 @@ Public Class Frm_Printer
     End Sub
 
     ''' <summary>
-    ''' Printing uses the printer and paper size last applied to Print_BarCode at load, in the
-    ''' preview or on a printer change.
+    ''' Printing uses the printer last applied to Print_BarCode and the paper size shown in the
+    ''' size controls.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
@@ -337,6 +342,8 @@ Public Class Frm_Printer
             MsgBox(Info(info_Text.请选择打印机), MsgBoxStyle.Information, Info(info_Text.信息))
             Exit Sub
         End If
+        Dim p As New PaperSize("p", NumPageWidth.Value, NumPageHeight.Value)
+        Me.Print_BarCode.DefaultPageSettings.PaperSize = p
         Print_BarCode.Print()
     End Sub
 
