@@ -21,6 +21,7 @@ Public Class ModbusTCP
 
     Private write_data() As Byte
     Private tcpSyncClBuffer(256) As Byte
+    Private recCount As Integer = 0
 
     Private ReadByteLen As UInt16 = 2
     Private StartByte As UInt16 = 9
@@ -94,6 +95,7 @@ Public Class ModbusTCP
                 Return False
             End If
 
+            If tcpAsyCl Is Nothing = False Then tcpAsyCl.Close()
             tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, CInt(_timeout))
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, CInt(_timeout))
@@ -102,6 +104,7 @@ Public Class ModbusTCP
             ' Ok_Connect or Err_ConErr, and AsynConnecting stays True until then.
             AsynConnecting = True
             tcpAsyCl.BeginConnect(Ip_Port, New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
+            Return True
 
 
         Catch ex As Exception
@@ -241,7 +244,12 @@ Public Class ModbusTCP
                 ReDim tcpSyncClBuffer(ReadByteLen - 1)
 
 
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+                Dim got As Integer = 0
+                While got < tcpSyncClBuffer.Length
+                    Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+                    If n = 0 Then Throw New SocketException(CInt(SocketError.ConnectionReset))
+                    got += n
+                End While
                 ReDim inData(DataByteLen - 1)
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
  
@@ -276,7 +284,7 @@ Public Class ModbusTCP
 
                     tcpAsyCl.Receive(RBuf)
                 End While
-                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), Nothing)
+                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), tcpAsyCl)
                 Select Case write_data(7)
                     Case 3, 4
                         ReadByteLen = write_data(11) * 2 + 9
@@ -311,11 +319,13 @@ Public Class ModbusTCP
                 Next
 
                 RecTimes = 0
+                recCount = 0
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, New AsyncCallback(AddressOf OnReceive), tcpAsyCl)
             Catch ex As Exception
 
                 ' After a failure the socket is reconnected only if it dropped. The request is not
                 ' resent.
+                CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
                 If tcpAsyCl.Connected = False Then Connect()
             End Try
         End If
@@ -326,12 +336,33 @@ Public Class ModbusTCP
         If result.IsCompleted = False Then
             CallReturnInfo(&HFF, &HFF, ModbusTCP.InfoNum.Err_SendFail)
         End If
+        Try
+            CType(result.AsyncState, Socket).EndSend(result)
+        Catch ex As Exception
+            CallReturnInfo(&HFF, &HFF, ModbusTCP.InfoNum.Err_SendFail)
+        End Try
     End Sub
 
     Private Sub OnReceive(ByVal result As IAsyncResult)
+        Dim n As Integer = 0
+        Try
+            n = CType(result.AsyncState, Socket).EndReceive(result)
+        Catch ex As Exception
+            n = 0
+        End Try
+        If n > 0 Then
+            recCount += n
+            If recCount < tcpSyncClBuffer.Length Then
+                Try
+                    CType(result.AsyncState, Socket).BeginReceive(tcpSyncClBuffer, recCount, tcpSyncClBuffer.Length - recCount, SocketFlags.None, New AsyncCallback(AddressOf OnReceive), result.AsyncState)
+                    Return
+                Catch ex As Exception
+                    n = 0
+                End Try
+            End If
+        End If
 
-
-        If result.IsCompleted = False Then
+        If result.IsCompleted = False OrElse n = 0 Then
             ReadSuccess = False
             CallReturnInfo(&HFF, &HFF, ModbusTCP.InfoNum.Err_ReadFail)
         Else

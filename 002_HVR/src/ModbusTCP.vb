@@ -18,9 +18,9 @@ Public Class ModbusTCP
     Private _port As UShort = 502       '端口
     Private write_data() As Byte    '写数据 发送后 方便 验证数据
     Private tcpSyncClBuffer(256) As Byte
-    Private ReadByteLen As Byte = 2   '读取字节长度
-    Private StartByte As Byte = 9    '启始字节
-    Private DataByteLen As Byte = 2   '数据字节长度
+    Private ReadByteLen As UShort = 2   '读取字节长度
+    Private StartByte As UShort = 9    '启始字节
+    Private DataByteLen As UShort = 2   '数据字节长度
     Private Shared connectDone As New ManualResetEvent(False)
     Public AsynConnecting As Boolean = False '异步正在连接
     Public ReadData() As Byte    '异步数据缓存
@@ -147,7 +147,6 @@ Public Class ModbusTCP
             Case 3
                 ' The reply is 9 header bytes plus 2 per register, read from byte 11 only. For
                 ' example, 4 registers give 17 bytes, with data at offset 9 and 8 bytes long.
-                ' Counts above 123 push the result past a Byte, and the assignment throws.
                 ReadByteLen = write_data(11) * 2 + 9
                 StartByte = 9
                 DataByteLen = write_data(11) * 2
@@ -224,6 +223,7 @@ Public Class ModbusTCP
                 ReDim tcpSyncClBuffer(0 To (ReadByteLen - 1))
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, Me.tcpAsyCl)
             Catch ex As Exception
+                CallReturnInfo(FunNum, FunNum, 4)
                 ' Connect builds a new socket, replacing the dropped one.
                 If Not tcpAsyCl.Connected Then
                     Me.Connect()
