@@ -377,6 +377,8 @@ Public Class SharedFun
             Com.DropDownWidth = Item_Width
         Catch ex As Exception
             Com.DropDownWidth = Item_Width
+        Finally
+            _Graphics.Dispose()
         End Try
 
     End Sub

@@ -759,6 +759,8 @@ L1:
         Catch ex As Exception
             ' 调整下拉列表框的宽度
             Com.DropDownWidth = droplistWidth
+        Finally
+            itemGraphics.Dispose()
         End Try
     End Sub
     Public Sub Check_MonitoringControl()
