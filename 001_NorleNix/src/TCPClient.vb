@@ -74,6 +74,9 @@ Public Class TCPClient
                 Return False
             End If
 
+            If Not tcpAsyCl Is Nothing Then
+                tcpAsyCl.Close()
+            End If
             tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, _timeout)
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReceiveTimeout, _timeout)
@@ -84,6 +87,7 @@ Public Class TCPClient
             ' The connection result arrives in ConnectCallback, not in the return value.
             ' AsynConnecting stays True until that callback runs.
             tcpAsyCl.BeginConnect(enp, New AsyncCallback(AddressOf ConnectCallback), tcpAsyCl)
+            Return True
 
         Catch e As Exception
             _connected = False
@@ -147,13 +151,20 @@ Public Class TCPClient
         End Select
 
 
-        If (Not (tcpAsyCl Is Nothing)) And tcpAsyCl.Connected Then
+        If (Not (tcpAsyCl Is Nothing)) AndAlso tcpAsyCl.Connected Then
             Try
 
                 ReDim tcpSyncClBuffer(ReadByteLen - 1)
                 ' Blocks for up to the receive timeout. A timeout raises SocketException, which is
                 ' reported as Err_ReadFail.
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+                Dim got As Integer = 0
+                While got < tcpSyncClBuffer.Length
+                    Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+                    If n = 0 Then
+                        Throw New SocketException(CInt(SocketError.ConnectionReset))
+                    End If
+                    got += n
+                End While
                 ReDim inData(DataByteLen - 1)
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
                 Return True
@@ -190,7 +201,7 @@ Public Class TCPClient
                 Dim sendMsg As String = BitConverter.ToString(dataBuf).Replace("-", "")
                 sendMsg = sendMsg + vbCrLf
                 Dim sendBytes() As Byte = Encoding.UTF8.GetBytes(sendMsg)
-                tcpAsyCl.BeginSend(sendBytes, 0, sendBytes.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), Nothing)   '使用异步发送
+                tcpAsyCl.BeginSend(sendBytes, 0, sendBytes.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), tcpAsyCl)   '使用异步发送
 
 
                 ' Zeroing the buffer leaves any part the reply does not fill as zeros in ReadData.
@@ -201,6 +212,7 @@ Public Class TCPClient
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, New AsyncCallback(AddressOf OnReceive), tcpAsyCl)
 
             Catch ex As Exception
+                CallReturnInfo(&HFF, &HFF, InfoNum.Err_SendFail)
                 ' Reconnects only when the socket reports that it is disconnected.
                 If Not tcpAsyCl.Connected Then
                     Connect()
@@ -214,13 +226,21 @@ Public Class TCPClient
     End Sub
 
     Private Sub OnSend(ByVal result As IAsyncResult)
-        If Not result.IsCompleted Then
+        Try
+            DirectCast(result.AsyncState, Socket).EndSend(result)
+        Catch ex As Exception
             CallReturnInfo(&HFF, &HFF, InfoNum.Err_SendFail)
-        End If
+        End Try
     End Sub
 
     Private Sub OnReceive(ByVal result As IAsyncResult)
-        If Not result.IsCompleted Then
+        Dim n As Integer = 0
+        Try
+            n = DirectCast(result.AsyncState, Socket).EndReceive(result)
+        Catch ex As Exception
+            n = 0
+        End Try
+        If n = 0 Then
             ReadSuccess = False
             CallReturnInfo(&HFF, &HFF, TCPClient.InfoNum.Err_ReadFail)
         Else
