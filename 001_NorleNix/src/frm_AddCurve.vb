@@ -43,7 +43,7 @@ Public Class frm_AddCurve
 
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = "" Then
+        If Trim(TextBox1.Text) = "" Then
             MsgBox(Info(info_Text.请输入曲线名称), MsgBoxStyle.Information, Info(info_Text.信息))
             Exit Sub
         End If
