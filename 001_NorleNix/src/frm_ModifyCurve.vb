@@ -35,7 +35,7 @@ Public Class frm_ModifyCurve
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Dim tempNode As Xml.XmlNode
         Dim Value As Byte = 0
-        If TextBox1.Text = "" Then
+        If Trim(TextBox1.Text) = "" Then
             MsgBox(Info(info_Text.请输入曲线名称), MsgBoxStyle.Information, Info(info_Text.信息))
             Exit Sub
         End If
