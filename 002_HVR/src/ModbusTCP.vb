@@ -25,6 +25,7 @@ Public Class ModbusTCP
     Public AsynConnecting As Boolean = False '异步正在连接
     Public ReadData() As Byte    '异步数据缓存
     Public ReadSuccess As Boolean = False   '数据接收成功
+    Private asyncReceived As Integer = 0
     ''' <summary>
     ''' This value is Shared, so setting Timeout on one instance changes it for all instances. It
     ''' only reaches sockets created by later Connect calls.
@@ -50,6 +51,7 @@ Public Class ModbusTCP
                 CallReturnInfo(255, 255, 1)
                 Return False
             End If
+            Me.Dispose()
             Me.tcpAsyCl = New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
             ' The value is in milliseconds and governs only the synchronous Send and Receive, not
             ' BeginConnect or the Begin* calls.
@@ -58,6 +60,7 @@ Public Class ModbusTCP
             Dim point As New System.Net.IPEndPoint(address, Me._port)
             Me.AsynConnecting = True
             Me.tcpAsyCl.BeginConnect(point, AddressOf ConnectCallback, Me.tcpAsyCl)
+            Return True
         Catch ex As Exception
             Me._connected = False
             Return False
@@ -143,6 +146,7 @@ Public Class ModbusTCP
     Public Function ReadSyncData(ByRef inData() As Byte) As Boolean
         ' write_data must already be set by a WriteSyncData or WriteAsyncData call. The expected
         ' reply layout depends on that request's function code.
+        Try
         Select Case write_data(7)
             Case 3
                 ' The reply is 9 header bytes plus 2 per register, read from byte 11 only. For
@@ -166,12 +170,21 @@ Public Class ModbusTCP
                 StartByte = 9
                 DataByteLen = write_data(11) * 2
         End Select
+        Catch ex As Exception
+            CallReturnInfo(write_data(7), write_data(7), 5)
+            Return False
+        End Try
 
 
         If (Not (tcpAsyCl Is Nothing)) AndAlso tcpAsyCl.Connected = True Then
             Try
                 ReDim tcpSyncClBuffer(0 To (ReadByteLen - 1))
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+                Dim got As Integer = 0
+                Do While got < tcpSyncClBuffer.Length
+                    Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+                    If n = 0 Then Throw New SocketException(CInt(SocketError.ConnectionReset))
+                    got += n
+                Loop
                 ReDim inData(0 To DataByteLen - 1)
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
 
@@ -195,7 +208,7 @@ Public Class ModbusTCP
         If (Not (tcpAsyCl Is Nothing)) AndAlso tcpAsyCl.Connected = True Then
             write_data = CreateReadHeader(FunNum, startAddress, length, FunNum)
             Try
-                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, Nothing)
+                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, Me.tcpAsyCl)
                 ' OnReceive uses StartByte and DataByteLen as they stand when the reply lands. A
                 ' second request before then changes them, so keep one request outstanding per
                 ' instance.
@@ -221,6 +234,7 @@ Public Class ModbusTCP
 
                 '开始接收数据
                 ReDim tcpSyncClBuffer(0 To (ReadByteLen - 1))
+                asyncReceived = 0
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, Me.tcpAsyCl)
             Catch ex As Exception
                 CallReturnInfo(FunNum, FunNum, 4)
@@ -233,13 +247,33 @@ Public Class ModbusTCP
     End Sub
     '发送完数据回调函数
     Private Sub OnSend(ByVal result As System.IAsyncResult)
-        If result.IsCompleted = False Then
+        Dim sent As Boolean = False
+        Try
+            CType(result.AsyncState, Socket).EndSend(result)
+            sent = True
+        Catch ex As Exception
+        End Try
+        If sent = False Then
             CallReturnInfo(255, 255, 4)  '主要是SendFail 还是  ReadFail 功能码 是255表示 不确定
 
         End If
     End Sub
     Private Sub OnReceive(ByVal result As System.IAsyncResult)
-        If result.IsCompleted = False Then
+        Dim n As Integer = 0
+        Try
+            Dim s As Socket = CType(result.AsyncState, Socket)
+            n = s.EndReceive(result)
+            If n > 0 Then
+                asyncReceived += n
+                If asyncReceived < tcpSyncClBuffer.Length Then
+                    s.BeginReceive(tcpSyncClBuffer, asyncReceived, tcpSyncClBuffer.Length - asyncReceived, SocketFlags.None, AddressOf OnReceive, s)
+                    Return
+                End If
+            End If
+        Catch ex As Exception
+            n = 0
+        End Try
+        If n = 0 Then
             Me.ReadSuccess = False
             CallReturnInfo(255, 255, 5)  ''都是255 主要根据错误号就行了  前者 TCP:255  功能码:255  5 读取错误
         Else
