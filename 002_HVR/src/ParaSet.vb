@@ -464,7 +464,7 @@ Module ParaSet
     ''' </summary>
     Public Action_9560_C() As String = New String() {"警告", "跳闸", "跳闸停机", "跳闸不停机", "指示"}
     Public Action_9560_TW() As String = New String() {"警告", "跳閘", "跳閘停機", "跳閘不停機", "指示"}
-    Public Action_9560_E() As String = New String() {"Warn", "Trip", "Trip and Stop", "Trip", "Indication"}
+    Public Action_9560_E() As String = New String() {"Warn", "Trip", "Trip and Stop", "Trip not Stop", "Indication"}
     ''' <summary>
     ''' Five communication port roles, with the same order in all three languages; index 4 is
     ''' reserved.
@@ -1023,7 +1023,7 @@ Module ParaSet
        "Input display string",
        "Confirmed to delete?",
        "Please input curve name",
-       "X coordinate value of the point is not less than the previous",
+       "X coordinate value of the point cannot be less than the previous",
        "Confirmed to delete?",
        "Only can be written in via USB connection.",
         "Communication has been connected." & vbCrLf & "Read the configuration or not?",
