@@ -247,6 +247,9 @@ Label_L0:
                 If FunNum = 12 Then
                     cp = ByteNum - 4
                     Chartimes = 2
+                ElseIf FunNum = 5 Or FunNum = 6 Then
+                    cp = ByteNum - 6
+                    Chartimes = 4
                 Else
                     cp = ByteNum - 5  '去掉起始目的地址、长度、校验
                     Chartimes = 3

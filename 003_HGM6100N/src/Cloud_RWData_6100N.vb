@@ -53,6 +53,7 @@ Module Cloud_RWData_6100N
     Public Function WriteConfig_Cloud(ByRef _BigConfig As BigConfig, ByVal _CurrBarValue As Integer, ByVal _barValue As Integer) As Boolean
 
         If _BigConfig.WriteConfig(_CurrBarValue, _barValue) = False Then
+            CancelFlag = False
             ComCmd.WConfig = False
             ProgressBar.Visible = False
             BtnCancel.Visible = False
@@ -310,7 +311,7 @@ Module Cloud_RWData_6100N
                 ' at WriteJZData + i.
                 If JZDataBuf(i) <> &HFFFF Then
 
-                    If Not ReadWriteData(0, 6, ComCmd.WriteJZData + i, JZDataBuf(i), 0) Then
+                    If Not ReadWriteData(ModAddr, 6, ComCmd.WriteJZData + i, JZDataBuf(i), 0) Then
                         If Cloud_RetrunData.errorMsg = GetErrorStr("hostiderror004") Then
                             If MsgBox(Info(info_Text.被其它机器锁定中_是否解锁), MsgBoxStyle.Information Or MsgBoxStyle.OkCancel, Info(info_Text.提示)) = MsgBoxResult.Ok Then
                                 Call UnLock_Cloud()

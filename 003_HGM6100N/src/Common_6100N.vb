@@ -29,7 +29,7 @@ Read_Again:
             Addr = YzCode
         ElseIf ComStyle = ComStyleType.HTTP Then
 
-            If YunMaoID = "" Then Return False
+            If YunMaoID = "" Then GoTo Close
             If TCPYzCode = 250 Then TCPYzCode = 0
             TCPYzCode += 1
             DataLeng_Byte = 93 '一包数据最多能读取93个寄存器
@@ -92,6 +92,9 @@ Read_Next:
             If FunNum = 12 Then
                 CharLeng = ByteNum - 4
                 DataOffset = 2
+            ElseIf FunNum = 5 Or FunNum = 6 Then
+                CharLeng = ByteNum - 6
+                DataOffset = 4
             Else
                 CharLeng = ByteNum - 5
                 DataOffset = 3
@@ -176,7 +179,8 @@ Read_Next:
                 Cloud_RetrunData.Retrun_SuccessFlag = False
                 Do While Tmr_Rxd_Flag = False
                     If CancelFlag Then
-                        Return True
+                        Tmr_Rxd.Enabled = False
+                        GoTo Close
                     End If
                     If Cloud_RetrunData.Retrun_SuccessFlag Then
                         If Cloud_RetrunData.ReadData_SuccessFlag Then
@@ -664,8 +668,8 @@ Close:
     Function ClearEvent() As Boolean
         ' Function 6 puts DataLeng in the value field, so both header registers are written as 0.
         ' Clear_Event is raised only if both writes succeed.
-        If Not (ReadWriteData(0, 6, &H2710, 0)) Then Return False
-        If Not (ReadWriteData(0, 6, &H2711, 0)) Then Return False
+        If Not (ReadWriteData(ModAddr, 6, &H2710, 0)) Then Return False
+        If Not (ReadWriteData(ModAddr, 6, &H2711, 0)) Then Return False
         RaiseEvent Clear_Event()
         Return True
     End Function

@@ -323,7 +323,7 @@ Module WorkMain_6100N
                             ' buffer index adds to it: a low word of 256 with i = 3 writes
                             ' register 259. Entries equal to 65535 are skipped, so those registers
                             ' are not written.
-                            If ReadWriteData(0, 6, (Common.ComCmd.WriteJZData And &HFFFF&) + i, JZDataBuf(i), &H0) = False Then
+                            If ReadWriteData(Common.ModAddr, 6, (Common.ComCmd.WriteJZData And &HFFFF&) + i, JZDataBuf(i), &H0) = False Then
                                 WorkNum = 0
                                 Common.ComCmd.WriteJZData = &H0
                                 Exit Sub
