@@ -391,6 +391,7 @@ Public Class DefinePage_HGM6100N
         End If
         ' Page IDs are reset after every change to the order or count.
         ModSub.SetPageID(f)
+        f.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Private Sub TableLayoutPanel1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TableLayoutPanel1.DragEnter
