@@ -56,6 +56,9 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ' here rather than rebuild JZDataBuf under it.
         If ComCmd.WriteJZData > 0 Then Exit Sub
         ReDim JZDataBuf(2)
+        ErrorProvider1.SetError(NumericUpDown20, "")
+        ErrorProvider1.SetError(NumericUpDown11, "")
+        ErrorProvider1.SetError(NumericUpDown10, "")
         If BigConfig_1000.ConfigList(81).ModValue = 9 Or BigConfig_1000.ConfigList(81).ModValue = 10 Then '0 ~10v 或 1-5V
             ' Ratio mode: new factor = entered value × 10 × current factor ÷ reading. The divisor
             ' Abs(reading − 1) + 1 equals the reading when the reading is 1 or more, and is 2 for
