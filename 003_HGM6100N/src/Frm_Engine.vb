@@ -1,6 +1,7 @@
 Imports System
 Imports NorleNix
 Public Class Frm_Engine
+    Private ValuesRead As Boolean = False
     ''' <summary>
     ''' Re-enabling the form either reloads the controls from the config lists or stores the
     ''' controls into them, depending on ReadValueFlag. Disabling the form does nothing.
@@ -13,7 +14,7 @@ Public Class Frm_Engine
 
     Private Sub Frm_Engine_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing stores the current control values, so edits made since the last re-enable are
-        ' kept.
+        ' kept. Nothing is stored if the last read stopped early.
         WriteValue()
     End Sub
 
@@ -27,6 +28,7 @@ Public Class Frm_Engine
     End Sub
     Private Sub ReadValue()
         Dim Value_uint16 As UInt16
+        ValuesRead = False
         Try
             ' Any exception ends the rest of the assignments. Controls after the failing line keep
             ' whatever values they had.
@@ -93,6 +95,7 @@ Public Class Frm_Engine
 
             EditConfig_12.CValue = BigConfig_2000.ConfigList(53).IndataValue
             EditConfig_13.CValue = BigConfig_2000.ConfigList(54).IndataValue
+            ValuesRead = True
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
             Exit Sub
@@ -103,6 +106,7 @@ Public Class Frm_Engine
 
         Dim tempValue As Byte
 
+        If ValuesRead = False Then Exit Sub
         Try
             BigConfig_2000.ConfigList(0).IndataValue = ComboBox1.SelectedIndex
             BigConfig_2000.ConfigList(50).IndataValue = ComboBox2.SelectedIndex
