@@ -32,11 +32,10 @@ Public Class Frm_Switch
         Try
             EditConfig_1.CValue = Define_6100N.BigConfig_1000.ConfigList(4).IndataValue
             EditConfig_2.CValue = Define_6100N.BigConfig_1000.ConfigList(19).IndataValue
-            ' A stored value outside the item range throws; the catch then skips the open-time
-            ' read below.
-            ComboBox1.SelectedIndex = Define_6100N.BigConfig_1000.ConfigList(79).IndataValue
             ' Open time comes from BigConfig_2000, unlike the other three.
             EditConfig_3.CValue = Define_6100N.BigConfig_2000.ConfigList(41).IndataValue
+            ' A stored value outside the item range throws; the values above are already read.
+            ComboBox1.SelectedIndex = Define_6100N.BigConfig_1000.ConfigList(79).IndataValue
         Catch ex As Exception
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
@@ -46,8 +45,10 @@ Public Class Frm_Switch
         Try
             Define_6100N.BigConfig_1000.ConfigList(4).IndataValue = EditConfig_1.CValue
             Define_6100N.BigConfig_1000.ConfigList(19).IndataValue = EditConfig_2.CValue
-            ' Writes -1 if nothing is selected.
-            Define_6100N.BigConfig_1000.ConfigList(79).IndataValue = ComboBox1.SelectedIndex
+            ' Keeps the stored value if nothing is selected.
+            If ComboBox1.SelectedIndex >= 0 Then
+                Define_6100N.BigConfig_1000.ConfigList(79).IndataValue = ComboBox1.SelectedIndex
+            End If
             Define_6100N.BigConfig_2000.ConfigList(41).IndataValue = EditConfig_3.CValue
         Catch ex As Exception
             MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
