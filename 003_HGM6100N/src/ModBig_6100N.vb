@@ -178,7 +178,7 @@ Public Class BigConfig
                     If i = 73 And Not Define_6100N.IFWriteContrPassword Then GoTo MyNext
                 End If
                 If Not NorleNix.Common.CancelFlag Then
-                    If Not Common_6100N.ReadWriteData(0, 6, Me.ConfigList(i).Address, Me.ConfigList(i).IndataValue, 0) Then
+                    If Not Common_6100N.ReadWriteData(NorleNix.Common.ModAddr, 6, Me.ConfigList(i).Address, Me.ConfigList(i).IndataValue, 0) Then
                         ' OkCancel Or YesNo is 1 Or 4 = 5, the RetryCancel value, and Critical Or
                         ' Question is 48, the Exclamation icon. Retry steps i back so Next writes
                         ' the same item again. Cancel returns False and leaves later items
