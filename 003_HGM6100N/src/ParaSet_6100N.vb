@@ -694,8 +694,8 @@ Module ParaSet_6100N
                                                    "21 ECU Warning",
                                                    "22 ECU Shutdown",
                                                    "23 ECU Communication Failure",
-                                                   "24 Speed Raise Relay",
-                                                   "25 Speed Drop Relay",
+                                                   "24 Speed Raise Pulse",
+                                                   "25 Speed Drop Pulse",
                                                    "26 Oil Pump Control",
                                                    "27 Pre-fuel",
                                                    "28 ECU Key Switch"
