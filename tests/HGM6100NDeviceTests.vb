@@ -94,6 +94,20 @@ Public Class HGM6100NDeviceTests
            End Function)
     End Sub
 
+    ''' <summary>A changed item whose first echo fails its CRC is sent again, and the write completes.</summary>
+    <Fact>
+    Public Sub WriteIsSentAgainAfterABadEcho()
+        Assert.Equal(1, SpoilReplies(6, 1, Sub() Ui(Function()
+                                                        Dim c As HGM6100N.HGM6100N = Connected("Engine")
+                                                        ReadParameters(c)
+                                                        Editor("EditConfig_3").CValue = 1300
+                                                        Common.ComCmd.WConfig = True
+                                                        Assert.Equal({Info(info_Text.模块配置写入完成)}, Cycle(c, Function() Not Common.ComCmd.WConfig))
+                                                        Assert.Equal(1300US, Dev.Registers(1020))
+                                                        Return 0
+                                                    End Function)))
+    End Sub
+
     ''' <summary>A wrong password is refused and the dialog declined; a cancel stops the write; nothing reaches the device.</summary>
     <Theory>
     <InlineData(False)>

@@ -58,6 +58,35 @@ Public Class HGM6100NTests
            End Function)
     End Sub
 
+    ''' <summary>
+    ''' The engine page with a stored start-attempt count outside 1 to 10 says so, and closing it
+    ''' leaves the blocks as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub PageWithAStoredValueOutOfRangeLeavesTheBlocks()
+        Ui(Function()
+               Dim c As HGM6100N.HGM6100N = NewController("HGM6120N/NC/CAN")
+               ' As after a read: an opened file leaves the flag set, and the page would read again.
+               HGM6100N.Define_6100N.ReadValueFlag = False
+               Dim stored As UShort = HGM6100N.Define_6100N.BigConfig_1000.ConfigList(8).IndataValue
+               HGM6100N.Define_6100N.BigConfig_1000.ConfigList(8).IndataValue = 50
+               Dim msgs As New List(Of String)
+               Try
+                   If Common.fr IsNot Nothing Then Common.fr.Close()
+                   Dim before As UShort() = Blocks()
+                   OkNextMessage(msgs)
+                   Open(c, "Engine")
+                   Common.fr.Close()
+                   Assert.Equal(before, Blocks())
+                   Assert.Single(msgs)
+                   Assert.EndsWith(" - ReadValue() Error!", msgs(0))
+               Finally
+                   HGM6100N.Define_6100N.BigConfig_1000.ConfigList(8).IndataValue = stored
+               End Try
+               Return 0
+           End Function)
+    End Sub
+
     ''' <summary>The custom theme page keeps the chosen theme in 3000[120] and shows it again.</summary>
     <Fact>
     Public Sub UserPageWritesItsThemeAndShowsItAgain()

@@ -97,31 +97,61 @@ Public Class HVRTests
     ''' <summary>A reply whose CRC is wrong is retried, then the read fails.</summary>
     <Fact>
     Public Sub BadCrcFails()
+        Assert.Equal(3, SpoilReplies(3, 3, Sub() Ui(Function()
+                                                        Assert.True(Open("USB"))
+                                                        Assert.False(ReadWriteData(ModAddr, 3, 0, 10))
+                                                        Assert.True(NorleNix.Common.ComData_Err)
+                                                        Return 0
+                                                    End Function)))
+    End Sub
+
+    ''' <summary>A write whose first echo fails its CRC is sent again and succeeds.</summary>
+    <Fact>
+    Public Sub WriteIsSentAgainAfterABadEcho()
+        Assert.Equal(1, SpoilReplies(6, 1, Sub() Ui(Function()
+                                                        Assert.True(Open("USB"))
+                                                        Assert.True(ReadWriteData(ModAddr, 6, 300, &H4321))
+                                                        Assert.Equal(&H4321US, InData(0))
+                                                        Return 0
+                                                    End Function)))
+    End Sub
+
+    ''' <summary>A TCP reply that arrives in two segments is read whole.</summary>
+    <Fact>
+    Public Sub TcpReplyInTwoSegmentsIsReadWhole()
+        Dev.Registers(1000) = &H1234 : Dev.Registers(1001) = &H5678
         Dev.Stop()
-        Dim replies As Integer = 0
-        Using fake As New UdpClient(New IPEndPoint(IPAddress.Loopback, Device.Device.RtuPort))
-            Dim t As New Thread(Sub()
-                                    Try
-                                        Do
-                                            Dim from As New IPEndPoint(IPAddress.Any, 0)
-                                            Dim r As Byte() = Dev.AnswerRtu(fake.Receive(from))
-                                            r(r.Length - 1) = r(r.Length - 1) Xor CByte(1)
-                                            fake.Send(r, r.Length, from)
-                                            replies += 1
+        Dim fake As New TcpListener(IPAddress.Loopback, 502)
+        fake.Start()
+        Dim t As New Thread(Sub()
+                                Try
+                                    Using c As TcpClient = fake.AcceptTcpClient(), s As NetworkStream = c.GetStream()
+                                        Dim req(11) As Byte
+                                        Do While s.Read(req, 0, 12) = 12
+                                            Dim ans As Byte() = Dev.Answer(req.Skip(7).Take(5).ToArray())
+                                            Dim r As Byte() = req.Take(4).Concat({CByte(0), CByte(ans.Length + 1), req(6)}).Concat(ans).ToArray()
+                                            s.Write(r, 0, 9)
+                                            Thread.Sleep(300)
+                                            s.Write(r, 9, r.Length - 9)
                                         Loop
-                                    Catch ex As Exception
-                                    End Try
-                                End Sub) With {.IsBackground = True}
-            t.Start()
+                                    End Using
+                                Catch ex As Exception
+                                End Try
+                            End Sub) With {.IsBackground = True}
+        t.Start()
+        Try
             Ui(Function()
-                   Assert.True(Open("USB"))
-                   Assert.False(ReadWriteData(ModAddr, 3, 0, 10))
-                   Assert.True(NorleNix.Common.ComData_Err)
+                   If NorleNix.Common.TCPClient IsNot Nothing Then NorleNix.Common.TCPClient.DisConnect()
+                   Assert.True(Open("TCP/IP"))
+                   Assert.True(ReadWriteData(ModAddr, 3, 1000, 2))
+                   Assert.Equal({&H1234US, &H5678US}, InData.Take(2))
+                   NorleNix.Common.TCPClient.DisConnect()
                    Return 0
                End Function)
-        End Using
-        Assert.Equal(3, replies)
-        Dev.Start()
+        Finally
+            fake.Stop()
+            Dev.Start()
+        End Try
     End Sub
 
     <Fact>

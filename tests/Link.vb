@@ -91,6 +91,38 @@ Public Module Link
         Click("btnConnect_Click")
     End Sub
 
+    ''' <summary>
+    ''' Runs body with a stand-in on the RTU port in front of the device that spoils the CRC of the
+    ''' first bad replies to frames of function fn; hands back how many it spoiled.
+    ''' </summary>
+    Public Function SpoilReplies(ByVal fn As Byte, ByVal bad As Integer, ByVal body As Action) As Integer
+        Dev.Stop()
+        Dim spoiled As Integer = 0
+        Try
+            Using fake As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Loopback, Device.Device.RtuPort))
+                Dim t As New Thread(Sub()
+                                        Try
+                                            Do
+                                                Dim from As New Net.IPEndPoint(Net.IPAddress.Any, 0)
+                                                Dim r As Byte() = Dev.AnswerRtu(fake.Receive(from))
+                                                If r(1) = fn AndAlso spoiled < bad Then
+                                                    r(r.Length - 1) = r(r.Length - 1) Xor CByte(1)
+                                                    spoiled += 1
+                                                End If
+                                                fake.Send(r, r.Length, from)
+                                            Loop
+                                        Catch ex As Exception
+                                        End Try
+                                    End Sub) With {.IsBackground = True}
+                t.Start()
+                body()
+            End Using
+        Finally
+            Dev.Start()
+        End Try
+        Return spoiled
+    End Function
+
     ''' <summary>The registers that differ from an earlier copy.</summary>
     Public Function Changed(ByVal before As UShort()) As Integer()
         Return Enumerable.Range(0, before.Length).Where(Function(i) Dev.Registers(i) <> before(i)).ToArray()
@@ -124,7 +156,7 @@ Public Module Link
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If Not known.Contains(f) AndAlso f.Visible Then
+                                   If Not known.Contains(f) AndAlso f.Visible AndAlso f.Modal Then
                                        t.Stop()
                                        act(f)
                                        Exit For
