@@ -5,7 +5,7 @@ Imports Xunit
 Imports HVR.Common
 Imports HVR.Define
 
-''' <summary>The jobs of 002 through its own code: settings, the links, register I/O.</summary>
+''' <summary>The jobs of HVR through its own code: settings, the links, register I/O.</summary>
 Public Class HVRTests
 
     <Fact>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' NorleNix's own messages (label printing and the curve library), in the three languages of
-''' Common.Language. 002 and 003 keep their own Info and info_Text.
+''' Common.Language. HVR and HGM6100N keep their own Info and info_Text.
 ''' </summary>
 Module Mod_Info
 

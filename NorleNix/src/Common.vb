@@ -41,7 +41,7 @@ Public Class Common
         tai_wan = 2
     End Enum
 
-    ''' <summary>The link in ComStyle, under the names 002 uses.</summary>
+    ''' <summary>The link in ComStyle, under the names HVR uses.</summary>
     Public Enum _ComType
         COM = 1
         USB = 2
@@ -49,7 +49,7 @@ Public Class Common
         Cloud = 4
     End Enum
 
-    ''' <summary>The link in ComStyle, under the names 003 uses.</summary>
+    ''' <summary>The link in ComStyle, under the names HGM6100N uses.</summary>
     Public Enum ComStyleType
         RS232 = 1
         USB_HID = 2
