@@ -48,7 +48,7 @@ Public Class ModbusTCP
             ' Only a literal address is accepted. A host name fails TryParse and raises InfoNum 1.
             If System.Net.IPAddress.TryParse(Me._ip, address) = False Then
                 ' '给窗体返回信息 编号255 表示TCP  255 功能码这里没有用 255 返回到严重错误
-                CallReturnInfo(255, 255, 1)
+                CallReturnInfo(255, 255, InfoNum.Err_IP)
                 Return False
             End If
             Me.Dispose()
@@ -73,10 +73,10 @@ Public Class ModbusTCP
         Me.AsynConnecting = False
         Dim s As Socket = CType(ar.AsyncState, Socket)
         If s.Connected = True Then
-            CallReturnInfo(255, 255, 0)   '连接上
+            CallReturnInfo(255, 255, InfoNum.Ok_Connect)   '连接上
             s.EndConnect(ar)
         Else
-            CallReturnInfo(1, 255, 3)
+            CallReturnInfo(1, 255, InfoNum.Err_ConErr)
             Try
                 If (Not s Is Nothing) Then
                     ' On failure, EndConnect rethrows the connect error, which is swallowed after
@@ -133,12 +133,12 @@ Public Class ModbusTCP
                 tcpAsyCl.Send(write_data, write_data.Length, SocketFlags.None)
                 Return True
             Catch ex As Exception
-                CallReturnInfo(FunNum, FunNum, 4)
+                CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
                 Return False
             End Try
         Else
             Me._connected = False
-            CallReturnInfo(2, FunNum, 3)
+            CallReturnInfo(2, FunNum, InfoNum.Err_ConErr)
             Return False
         End If
     End Function
@@ -171,7 +171,7 @@ Public Class ModbusTCP
                 DataByteLen = write_data(11) * 2
         End Select
         Catch ex As Exception
-            CallReturnInfo(write_data(7), write_data(7), 5)
+            CallReturnInfo(write_data(7), write_data(7), InfoNum.Err_ReadFail)
             Return False
         End Try
 
@@ -190,12 +190,12 @@ Public Class ModbusTCP
 
                 Return True
             Catch ex As Exception
-                CallReturnInfo(write_data(7), write_data(7), 5)
+                CallReturnInfo(write_data(7), write_data(7), InfoNum.Err_ReadFail)
                 Return False
             End Try
         Else
             Me._connected = False
-            CallReturnInfo(33, write_data(7), 3)
+            CallReturnInfo(33, write_data(7), InfoNum.Err_ConErr)
             Return False
         End If
     End Function
@@ -237,7 +237,7 @@ Public Class ModbusTCP
                 asyncReceived = 0
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, Me.tcpAsyCl)
             Catch ex As Exception
-                CallReturnInfo(FunNum, FunNum, 4)
+                CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
                 ' Connect builds a new socket, replacing the dropped one.
                 If Not tcpAsyCl.Connected Then
                     Me.Connect()
@@ -254,7 +254,7 @@ Public Class ModbusTCP
         Catch ex As Exception
         End Try
         If sent = False Then
-            CallReturnInfo(255, 255, 4)  '主要是SendFail 还是  ReadFail 功能码 是255表示 不确定
+            CallReturnInfo(255, 255, InfoNum.Err_SendFail)  '主要是SendFail 还是  ReadFail 功能码 是255表示 不确定
 
         End If
     End Sub
@@ -275,7 +275,7 @@ Public Class ModbusTCP
         End Try
         If n = 0 Then
             Me.ReadSuccess = False
-            CallReturnInfo(255, 255, 5)  ''都是255 主要根据错误号就行了  前者 TCP:255  功能码:255  5 读取错误
+            CallReturnInfo(255, 255, InfoNum.Err_ReadFail)  ''都是255 主要根据错误号就行了  前者 TCP:255  功能码:255  5 读取错误
         Else
             ' ReadData is reallocated on each reply, so a reference held from an earlier read
             ' keeps the old bytes.
