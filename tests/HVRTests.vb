@@ -192,4 +192,10 @@ Public Class HVRTests
                Return 0
            End Function)
     End Sub
+
+    ''' <summary>A permission check with no cloud client is refused.</summary>
+    <Fact>
+    Public Sub PermissionWithoutACloudClientIsRefused()
+        Assert.False(PDQX(1))
+    End Sub
 End Class

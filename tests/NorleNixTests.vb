@@ -202,4 +202,38 @@ Public Class NorleNixTests
                Return 0
            End Function)
     End Sub
+    ''' <summary>截取 keeps the digits as they stand, in each of the three widths; 进位 adds one unit where anything is cut.</summary>
+    <Fact>
+    Public Sub DoubleNumCutsOrRoundsUp()
+        Assert.Equal("1", SharedFun.GetDoubleNum(1.96D, 0, SharedFun.Add_Cut.截取))
+        Assert.Equal("1.2", SharedFun.GetDoubleNum(1.296D, 1, SharedFun.Add_Cut.截取))
+        Assert.Equal("1.29", SharedFun.GetDoubleNum(1.2996D, 2, SharedFun.Add_Cut.截取))
+        Assert.Equal("1.3", SharedFun.GetDoubleNum(1.296D, 1))
+    End Sub
+
+    ''' <summary>An upload's text fields reach the server as given, the last one before a file too.</summary>
+    <Fact>
+    Public Sub UploadKeepsTheTextFieldsAsGiven()
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim url As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        free.Stop()
+        Using server As New Net.HttpListener
+            server.Prefixes.Add(url)
+            server.Start()
+            Dim parts As String() = Nothing
+            Dim serve = Threading.Tasks.Task.Run(Sub()
+                                                     Dim c = server.GetContext()
+                                                     Dim body As String = New IO.StreamReader(c.Request.InputStream).ReadToEnd()
+                                                     parts = body.Split({vbCrLf & "--" & c.Request.ContentType.Split("="c)(1)}, StringSplitOptions.None)
+                                                     Dim ok As Byte() = Text.Encoding.UTF8.GetBytes("ok")
+                                                     c.Response.OutputStream.Write(ok, 0, ok.Length)
+                                                     c.Response.Close()
+                                                 End Sub)
+            Dim file As New Mod_HTTP._FileInfo With {.fileKey = "f", .fileName = "a.jpg", .fileStream = New IO.MemoryStream({1, 2, 3})}
+            Assert.Equal("ok", HttpUploadFile(url, New Dictionary(Of String, String) From {{"a", "1"}, {"b", "2"}}, New List(Of Mod_HTTP._FileInfo) From {file}))
+            serve.Wait()
+            Assert.Equal({"1", "2"}, parts.Take(2).Select(Function(p) p.Substring(p.IndexOf(vbCrLf & vbCrLf) + 4)))
+        End Using
+    End Sub
 End Class

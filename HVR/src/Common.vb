@@ -802,6 +802,7 @@ L1:
         ' once.
         buf(0) = &HFE
         buf(1) = QXLX
+        If TCPCloudClient Is Nothing Then Return False
         TCPCloudClient.WriteAsyncData(buf)
 
         Dim d1 As Long = Now.Ticks

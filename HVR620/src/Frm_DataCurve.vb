@@ -71,6 +71,7 @@ Public Class Frm_DataCurve
             AxTChart1.Series(2).Clear()
         End If
 
+        Call SetTChart_MaxMin()
         ' With every slot empty, series 0 stays active but empty. This keeps the default axes, 0
         ' to 3000 and 0 to 100, on screen.
         If (My.Settings.Series0 = (-1) And My.Settings.Series1 = (-1) And My.Settings.Series2 = (-1)) Then
@@ -169,7 +170,8 @@ Public Class Frm_DataCurve
             tmpY(i) = DisplayData(index, i)
         Next
         Series.AddArray(tmpX.Length, tmpY, tmpX)
-        Call SetTChart_MaxMin()
+        ' While Load fills the slots, the range waits until every chosen series holds its points.
+        If FrmLoad Then Call SetTChart_MaxMin()
         AxTChart1.Legend.Visible = True
     End Sub
 

@@ -201,12 +201,14 @@ Public Module Mod_HTTP
             If Not dicKeyValue Is Nothing Then
                 Dim builderTextParams As New StringBuilder()
                 For Each key As String In dicKeyValue.Keys
+                    ' A value ends at the CRLF that begins the next delimiter, so a text part after
+                    ' another begins with that CRLF, as the file parts and the foot do.
+                    If builderTextParams.Length > 0 Then builderTextParams.Append(vbCrLf)
                     builderTextParams.Append("--" & strBoundary)
                     builderTextParams.Append(vbCrLf)
                     builderTextParams.Append("Content-Disposition: form-data; name= """ + key + """")
                     builderTextParams.Append(vbCrLf & vbCrLf)
                     builderTextParams.Append(dicKeyValue(key))
-                    builderTextParams.Append(vbCrLf)
                 Next
                 Dim paramsBuf As Byte()
                 paramsBuf = System.Text.Encoding.UTF8.GetBytes(builderTextParams.ToString)

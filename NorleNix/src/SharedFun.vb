@@ -227,7 +227,7 @@ Public Class SharedFun
         Return str
     End Function
     ''' <summary>
-    ''' Keeps point decimals by scaling one digit further, rounding with CLng and then
+    ''' Keeps point decimals by scaling one digit further, cutting with Fix and then
     ''' integer-dividing by 10. With 进位, one unit in the last kept place is added if anything was
     ''' cut off. For example 1.23 with point 1 gives "1.3", or "1.2" with 截取. Any point above 2
     ''' returns SourceNum unchanged.
@@ -235,7 +235,7 @@ Public Class SharedFun
     Public Shared Function GetDoubleNum(ByVal SourceNum As Decimal, Optional ByVal point As Byte = 1, Optional ByVal Flag As Add_Cut = Add_Cut.进位) As String
         If point = 0 Then
             Dim Num As Double
-            Num = CLng(SourceNum * 10) \ 10
+            Num = Fix(SourceNum * 10) \ 10
             If Flag = Add_Cut.进位 Then
                 If SourceNum - Num > 0 Then
                     Return Num + 1
@@ -248,7 +248,7 @@ Public Class SharedFun
         ElseIf point = 1 Then
             Dim Num As Double
 
-            Num = (CLng(SourceNum * 100) \ 10) / 10
+            Num = (Fix(SourceNum * 100) \ 10) / 10
 
             If Flag = Add_Cut.进位 Then
                 If SourceNum - Num > 0 Then
@@ -262,7 +262,7 @@ Public Class SharedFun
 
         ElseIf point = 2 Then
             Dim Num As Double
-            Num = (CLng(SourceNum * 1000) \ 10) / 100
+            Num = (Fix(SourceNum * 1000) \ 10) / 100
 
             If Flag = Add_Cut.进位 Then
                 If SourceNum - Num > 0 Then
