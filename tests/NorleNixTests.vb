@@ -202,6 +202,7 @@ Public Class NorleNixTests
                Return 0
            End Function)
     End Sub
+
     ''' <summary>截取 keeps the digits as they stand, in each of the three widths; 进位 adds one unit where anything is cut.</summary>
     <Fact>
     Public Sub DoubleNumCutsOrRoundsUp()
